@@ -370,6 +370,21 @@ Partial Public Class FrmMain
         ChangeType("HPD300")
     End Sub
 
+    Private Sub HVD300ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HVD300ToolStripMenuItem2.Click
+        Define.InitValue(0) = "HVD300"
+        ChangeType("HVD300")
+    End Sub
+
+    Private Sub HFT300ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HFT300ToolStripMenuItem2.Click
+        Define.InitValue(0) = "HFT300"
+        ChangeType("HFT300")
+    End Sub
+
+    Private Sub HOC300ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HOC300ToolStripMenuItem2.Click
+        Define.InitValue(0) = "HOC300"
+        ChangeType("HOC300")
+    End Sub
+
 #End Region
 
 #Region "菜单切换"

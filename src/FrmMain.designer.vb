@@ -1039,22 +1039,6 @@ Partial Class FrmMain
         Me.Label28.ForeColor = System.Drawing.Color.Sienna
         Me.Label28.Name = "Label28"
         '
-        'NumericUpDown7
-        '
-        resources.ApplyResources(Me.NumericUpDown7, "NumericUpDown7")
-        Me.NumericUpDown7.Maximum = New Decimal(New Integer() {1000, 0, 0, 0})
-        Me.NumericUpDown7.Minimum = New Decimal(New Integer() {30, 0, 0, 0})
-        Me.NumericUpDown7.Name = "NumericUpDown7"
-        Me.NumericUpDown7.Value = New Decimal(New Integer() {100, 0, 0, 0})
-        '
-        'NumericUpDown8
-        '
-        resources.ApplyResources(Me.NumericUpDown8, "NumericUpDown8")
-        Me.NumericUpDown8.Maximum = New Decimal(New Integer() {30000, 0, 0, 0})
-        Me.NumericUpDown8.Minimum = New Decimal(New Integer() {30, 0, 0, 0})
-        Me.NumericUpDown8.Name = "NumericUpDown8"
-        Me.NumericUpDown8.Value = New Decimal(New Integer() {100, 0, 0, 0})
-        '
         'TrackBar7
         '
         resources.ApplyResources(Me.TrackBar7, "TrackBar7")
@@ -1074,6 +1058,22 @@ Partial Class FrmMain
         Me.TrackBar8.Name = "TrackBar8"
         Me.TrackBar8.TickStyle = System.Windows.Forms.TickStyle.None
         Me.TrackBar8.Value = 100
+        '
+        'NumericUpDown7
+        '
+        resources.ApplyResources(Me.NumericUpDown7, "NumericUpDown7")
+        Me.NumericUpDown7.Maximum = New Decimal(New Integer() {1000, 0, 0, 0})
+        Me.NumericUpDown7.Minimum = New Decimal(New Integer() {30, 0, 0, 0})
+        Me.NumericUpDown7.Name = "NumericUpDown7"
+        Me.NumericUpDown7.Value = New Decimal(New Integer() {100, 0, 0, 0})
+        '
+        'NumericUpDown8
+        '
+        resources.ApplyResources(Me.NumericUpDown8, "NumericUpDown8")
+        Me.NumericUpDown8.Maximum = New Decimal(New Integer() {30000, 0, 0, 0})
+        Me.NumericUpDown8.Minimum = New Decimal(New Integer() {30, 0, 0, 0})
+        Me.NumericUpDown8.Name = "NumericUpDown8"
+        Me.NumericUpDown8.Value = New Decimal(New Integer() {100, 0, 0, 0})
         '
         'Label34
         '
@@ -1386,6 +1386,16 @@ Partial Class FrmMain
         resources.ApplyResources(Me.Panel7, "Panel7")
         Me.Panel7.Name = "Panel7"
         '
+        'TrackBar2
+        '
+        resources.ApplyResources(Me.TrackBar2, "TrackBar2")
+        Me.TrackBar2.LargeChange = 1
+        Me.TrackBar2.Maximum = 6000
+        Me.TrackBar2.Minimum = 5
+        Me.TrackBar2.Name = "TrackBar2"
+        Me.TrackBar2.TickStyle = System.Windows.Forms.TickStyle.None
+        Me.TrackBar2.Value = 500
+        '
         'NumericUpDown2
         '
         resources.ApplyResources(Me.NumericUpDown2, "NumericUpDown2")
@@ -1404,16 +1414,6 @@ Partial Class FrmMain
         resources.ApplyResources(Me.Label1, "Label1")
         Me.Label1.ForeColor = System.Drawing.Color.Sienna
         Me.Label1.Name = "Label1"
-        '
-        'TrackBar2
-        '
-        resources.ApplyResources(Me.TrackBar2, "TrackBar2")
-        Me.TrackBar2.LargeChange = 1
-        Me.TrackBar2.Maximum = 6000
-        Me.TrackBar2.Minimum = 5
-        Me.TrackBar2.Name = "TrackBar2"
-        Me.TrackBar2.TickStyle = System.Windows.Forms.TickStyle.None
-        Me.TrackBar2.Value = 500
         '
         'Label3
         '
@@ -1437,6 +1437,16 @@ Partial Class FrmMain
         Me.Panel5.Controls.Add(Me.TrackBar3)
         resources.ApplyResources(Me.Panel5, "Panel5")
         Me.Panel5.Name = "Panel5"
+        '
+        'TrackBar3
+        '
+        resources.ApplyResources(Me.TrackBar3, "TrackBar3")
+        Me.TrackBar3.LargeChange = 1
+        Me.TrackBar3.Maximum = 6000
+        Me.TrackBar3.Minimum = 5
+        Me.TrackBar3.Name = "TrackBar3"
+        Me.TrackBar3.TickStyle = System.Windows.Forms.TickStyle.None
+        Me.TrackBar3.Value = 500
         '
         'NumericUpDown3
         '
@@ -1468,16 +1478,6 @@ Partial Class FrmMain
         resources.ApplyResources(Me.Label8, "Label8")
         Me.Label8.ForeColor = System.Drawing.SystemColors.WindowText
         Me.Label8.Name = "Label8"
-        '
-        'TrackBar3
-        '
-        resources.ApplyResources(Me.TrackBar3, "TrackBar3")
-        Me.TrackBar3.LargeChange = 1
-        Me.TrackBar3.Maximum = 6000
-        Me.TrackBar3.Minimum = 5
-        Me.TrackBar3.Name = "TrackBar3"
-        Me.TrackBar3.TickStyle = System.Windows.Forms.TickStyle.None
-        Me.TrackBar3.Value = 500
         '
         'Panel6
         '
