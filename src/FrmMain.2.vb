@@ -65,8 +65,9 @@ Partial Public Class FrmMain
 
 
           ' Files at 1003 or later skip two fields, the version and the model, then fill
-          ' IndataConfig(0) to (17) by position. This loop reads to EOF, so the While loop below
-          ' does nothing for them.
+          ' IndataConfig(0) to (17) by position. SaveFile leaves out the unnamed entries 15 and
+          ' 16, so the value after index 14 is index 17. This loop reads to EOF, so the While
+          ' loop below does nothing for them.
           If level >= 1003 Then
             ReadCount02 = 1
 
@@ -74,6 +75,7 @@ Partial Public Class FrmMain
               Input(FNum, displaystring)
               displaystring = displaystring.Substring(displaystring.IndexOf("=") + 1)
               If ReadNum > ReadCount02 Then
+                If ReadCount = 15 Then ReadCount = 17
 
                 ' Fields past index 17 are read but dropped.
                 If ReadCount <= 17 Then
