@@ -8,7 +8,7 @@ Public Class StartTests
         Ui.Start()
         Assert.Equal({"TabPage配置选项", "TabPageHPD300", "TabPageModuleInf"}, Ui.StartTabs)
         Assert.Equal("HPD300", Ui.StartModel)
-        Assert.Equal(IO.Ports.SerialPort.GetPortNames().Length, Ui.StartPorts)
+        Assert.Equal(Ui.MachinePorts, Ui.StartPorts)
         Assert.Equal(If(Threading.Thread.CurrentThread.CurrentUICulture.Name.StartsWith("zh"), "配置选项", "Edit Config"), Ui.StartLanguage)
     End Sub
 
@@ -106,10 +106,13 @@ Public Class StartTests
     Public Sub LanguageMenuSwitchesTexts()
         Ui.Click(Ui.Main.中文ToolStripMenuItem)
         Assert.Equal("配置选项", Ui.Run(Function() Ui.Main.TabPage配置选项.Text))
+        Assert.Equal("文件(&F)", Ui.Run(Function() Ui.Main.FileMenu.Text))
         Assert.Equal(0, CInt(InitValue(1)))
         Ui.Click(Ui.Main.英文ToolStripMenuItem)
         Assert.Equal("Edit Config", Ui.Run(Function() Ui.Main.TabPage配置选项.Text))
         Assert.Equal("Module Inf", Ui.Run(Function() Ui.Main.TabPageModuleInf.Text))
+        Assert.Equal("&File", Ui.Run(Function() Ui.Main.FileMenu.Text))
+        Assert.Equal("Read Config", Ui.Run(Function() Ui.Main.ToolStripButton9.ToolTipText))
     End Sub
 
     <Fact>

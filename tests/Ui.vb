@@ -20,7 +20,7 @@ Module Ui
     Public Answer As DialogResult = DialogResult.OK
     Public Handler As Func(Of Form, Boolean)
     ''' <summary>What the window showed right after it opened.</summary>
-    Public StartTabs As String(), StartPorts As Integer, StartModel As String, StartLanguage As String
+    Public StartTabs As String(), StartPorts As String(), MachinePorts As String(), StartModel As String, StartLanguage As String
     Private Ready As New ManualResetEvent(False)
     Private WithEvents Dismisser As Windows.Forms.Timer
 
@@ -39,7 +39,8 @@ Module Ui
                                 Dismisser.Start()
                                 AddHandler Window.Shown, Sub()
                                                            StartTabs = Main.TabControl1.TabPages.Cast(Of TabPage).Select(Function(p) p.Name).ToArray()
-                                                           StartPorts = Main.ToolStripSplitButton1.Items.Count
+                                                           StartPorts = Main.ToolStripSplitButton1.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToArray()
+                                                           MachinePorts = IO.Ports.SerialPort.GetPortNames()
                                                            StartModel = InitValue(0)
                                                            StartLanguage = Main.TabPage配置选项.Text
                                                            Ready.Set()
