@@ -605,7 +605,7 @@ Partial Public Class FrmMain
           SoftMsg = MsgBox("当前版本:V" + SoftVer + Chr(13) & Chr(10) & "最新版本:" + Webstrings + Chr(13) & Chr(10) + "您确定要更新吗?", MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation, "提示")
         ElseIf InitValue(1) = 1 Then
 
-          SoftMsg = MsgBox("Current Version:V" + SoftVer + Chr(13) & Chr(10) & "Latest Version:" + Webstrings + Chr(13) & Chr(10) + "Are you sure you want to update it?")
+          SoftMsg = MsgBox("Current Version:V" + SoftVer + Chr(13) & Chr(10) & "Latest Version:" + Webstrings + Chr(13) & Chr(10) + "Are you sure you want to update it?", MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation, "Prompt")
         End If
         If SoftMsg = MsgBoxResult.Ok Then
           ' The version text is escaped before it is placed in the download URL.
