@@ -14,8 +14,6 @@ Public Class StartTests
 
     <Fact>
     Public Sub NewLoadsDefaultsAndModelPage()
-        Dim f = Ui.Main
-        Ui.Start()
         For Each m In {"HVD300", "HFT300", "HOC300", "HPD300"}
             Dim item As ToolStripItem = Ui.Run(Function() Ui.Main.NewToolStripMenuItem.DropDownItems(m & "ToolStripMenuItem"))
             Ui.Run(Sub() Ui.Main.TrackBar6.Value = 400)
