@@ -173,8 +173,8 @@ Partial Public Class FrmMain
     If KeyName = "JZ" Then
       ' ChangeTabPages always leaves three pages, so a fourth can only be the calibration page.
       If TabControl1.TabPages.Count > 3 Then
-        TabControl1.TabPages.Remove(TabPage校准数据)
         TabControl1.SelectTab(1)
+        TabControl1.TabPages.Remove(TabPage校准数据)
       Else
         TabControl1.TabPages.Add(TabPage校准数据)
         TabControl1.SelectTab(TabPage校准数据)

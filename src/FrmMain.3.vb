@@ -92,6 +92,7 @@ Partial Public Class FrmMain
             ToolStripLabel4.Visible = False
 
             ToolStripTextBox4.Text = ""
+            TabControl1.SelectTab(0)
             TabControl1.TabPages.Clear()
             TabControl1.TabPages.Add(TabPage配置选项)
             TabControl1.TabPages.Add(TabPageHPD300)
@@ -140,6 +141,7 @@ Partial Public Class FrmMain
             ToolStripLabel4.Visible = False
 
             ToolStripTextBox4.Text = ""
+            TabControl1.SelectTab(0)
             TabControl1.TabPages.Clear()
 
             TabControl1.TabPages.Add(TabPage配置选项)
@@ -188,6 +190,7 @@ Partial Public Class FrmMain
 
             ToolStripTextBox4.Text = ""
 
+            TabControl1.SelectTab(0)
             TabControl1.TabPages.Clear()
             TabControl1.TabPages.Add(TabPage配置选项)
             TabControl1.TabPages.Add(TabPageHFT300)
@@ -232,6 +235,7 @@ Partial Public Class FrmMain
 
             ToolStripTextBox4.Text = ""
 
+            TabControl1.SelectTab(0)
             TabControl1.TabPages.Clear()
             TabControl1.TabPages.Add(TabPage配置选项)
             TabControl1.TabPages.Add(TabPageHOC300)

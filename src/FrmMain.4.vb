@@ -128,6 +128,7 @@ Partial Public Class FrmMain
             ' Pages are rebuilt only when this type's page is missing, so repeated calls with the
             ' same type leave the tabs untouched. An unknown type changes nothing.
             If TabControl1.TabPages.Contains(Me.TabPageHPD300) = False Then
+                TabControl1.SelectTab(0)
                 TabControl1.TabPages.Clear()
                 TabControl1.TabPages.Add(Me.TabPage配置选项)
                 TabControl1.TabPages.Add(Me.TabPageHPD300)
@@ -142,6 +143,7 @@ Partial Public Class FrmMain
         End If
         If RealTimeControlType = "HVD300" Then
             If TabControl1.TabPages.Contains(Me.TabPageHVD300) = False Then
+                TabControl1.SelectTab(0)
                 TabControl1.TabPages.Clear()
                 TabControl1.TabPages.Add(Me.TabPage配置选项)
                 TabControl1.TabPages.Add(Me.TabPageHVD300)
@@ -155,6 +157,7 @@ Partial Public Class FrmMain
         End If
         If RealTimeControlType = "HFT300" Then
             If TabControl1.TabPages.Contains(Me.TabPageHFT300) = False Then
+                TabControl1.SelectTab(0)
                 TabControl1.TabPages.Clear()
                 TabControl1.TabPages.Add(Me.TabPage配置选项)
                 TabControl1.TabPages.Add(Me.TabPageHFT300)
@@ -168,6 +171,7 @@ Partial Public Class FrmMain
         End If
         If RealTimeControlType = "HOC300" Then
             If TabControl1.TabPages.Contains(Me.TabPageHOC300) = False Then
+                TabControl1.SelectTab(0)
                 TabControl1.TabPages.Clear()
                 TabControl1.TabPages.Add(Me.TabPage配置选项)
                 TabControl1.TabPages.Add(Me.TabPageHOC300)

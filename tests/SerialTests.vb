@@ -115,16 +115,51 @@ Public Class SerialTests
                End Sub)
     End Sub
 
-    <Fact>
-    Public Sub CalibrationTurnsTargetsIntoFactors()
-        Line.SetInputs("uab=400", "ia=500", "r1000=0")
-        OperatePower = 1
-        ' Ctrl+J then Ctrl+Z adds the calibration page.
+    ''' <summary>Ctrl+J then Ctrl+Z, as FrmMain_KeyPress gets them, adds or removes the calibration page.</summary>
+    Private Shared Sub ToggleCalibrationPage()
         Ui.Run(Sub()
                    Dim key = GetType(FrmMain).GetMethod("FrmMain_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                    key.Invoke(Ui.Main, {Ui.Main, New KeyPressEventArgs(Chr(10))})
                    key.Invoke(Ui.Main, {Ui.Main, New KeyPressEventArgs(Chr(26))})
                End Sub)
+    End Sub
+
+    ''' <summary>Puts the focus in the UAB target box of the calibration page.</summary>
+    Private Shared Sub FocusCalibrationBox()
+        Ui.Run(Sub() Ui.Main.NumericUpDown21.Focus())
+        Line.WaitFor(Function() Ui.Main.NumericUpDown21.ContainsFocus)
+    End Sub
+
+    Private Shared Function PageNames() As String()
+        Return Ui.Run(Function() Ui.Main.TabControl1.TabPages.Cast(Of TabPage).Select(Function(p) p.Name).ToArray())
+    End Function
+
+    <Fact>
+    Public Sub CalibrationPageLeavesWithTheFocusInIt()
+        ' Mono moves the focus on from a removed selected page before it updates the selection, so
+        ' the window selects another page first.
+        Line.WaitFor(Function() Ui.Main.TabControl1.TabPages.Contains(Ui.Main.TabPageHPD300))
+        ToggleCalibrationPage()
+        FocusCalibrationBox()
+        ToggleCalibrationPage()
+        Assert.Equal({"TabPage配置选项", "TabPageHPD300", "TabPageModuleInf"}, PageNames())
+        Assert.Equal(1, Ui.Run(Function() Ui.Main.TabControl1.SelectedIndex))
+        ToggleCalibrationPage()
+        FocusCalibrationBox()
+        Ui.Click(Ui.Main.HPD300ToolStripMenuItem1)
+        Assert.Equal({"TabPage配置选项", "TabPageHPD300", "TabPageModuleInf"}, PageNames())
+        Assert.Equal(0, Ui.Run(Function() Ui.Main.TabControl1.SelectedIndex))
+    End Sub
+
+    <Fact>
+    Public Sub CalibrationTurnsTargetsIntoFactors()
+        Line.SetInputs("uab=400", "ia=500", "r1000=0")
+        OperatePower = 1
+        ToggleCalibrationPage()
+        ' The targets are worked out from the factors, which the page's timer copies in from the
+        ' calibration read; a reading shown after that read is in shows that they are there.
+        Line.WaitFor(Function() JZSJData(0) = 1000)
+        Ui.Run(Sub() Ui.Main.Label98.Text = "")
         Line.WaitFor(Function() Ui.Main.TabControl1.SelectedTab Is Ui.Main.TabPage校准数据 AndAlso Ui.Main.Label98.Text = "400" AndAlso Ui.Main.Button46.Enabled)
         Dim mark = Line.Requests().Length
         ' Voltage: target 420 against a reading of 400 gives factor 1050, and the next reading meets it.
@@ -159,7 +194,8 @@ Public Class SerialTests
         Line.WaitFor(Function() Line.WritesSince(mark).Distinct().Count() = 3)
         Assert.Equal({"write 9000=1000 broadcast", "write 9012=1000 broadcast", "write 9016=1001 broadcast"}, Line.WritesSince(mark).Distinct())
         Line.WaitFor(Function() Ui.Main.Label98.Text = "400")
-        ' 模块型号设置 changes the module's model, and the pages follow.
+        ' 模块型号设置 changes the module's model, and the pages follow, with the focus on the page.
+        FocusCalibrationBox()
         Ui.Run(Sub()
                    Ui.Main.ModuleNameComboBox.SelectedIndex = 3
                    Ui.Main.Button2.PerformClick()

@@ -55,11 +55,18 @@ Module Ui
 
     ''' <summary>Runs a step on the window's thread and waits for it.</summary>
     Public Sub Run(ByVal a As System.Action)
-        Main.Invoke(a)
+        Run(Function()
+                a()
+                Return True
+            End Function)
     End Sub
 
     Public Function Run(Of T)(ByVal f As Func(Of T)) As T
-        Return CType(Main.Invoke(f), T)
+        Dim r = Main.BeginInvoke(f)
+        ' An exception that escapes the window's message loop ends its thread; Invoke would then
+        ' wait for ever.
+        If Not r.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException("the window's thread does not answer")
+        Return CType(Main.EndInvoke(r), T)
     End Function
 
     ''' <summary>Lets the window's timers run for a while.</summary>
