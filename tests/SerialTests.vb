@@ -54,6 +54,8 @@ Public Class SerialTests
 
     <Fact>
     Public Sub WriteConfigurationWritesOnlyChangedRegistersWithPassword()
+        ' A read still showing its message would clear the new request once the message closes.
+        Line.WaitFor(Function() Not ComCmd.RConfig)
         Ui.Click(Ui.Main.读取配置RToolStripMenuItem)
         Line.WaitFor(Function() Ui.Messages.Contains(Info(info_Text.读取配置完成)))
         ' A wrong password writes nothing.
