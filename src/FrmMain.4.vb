@@ -357,10 +357,10 @@ Partial Public Class FrmMain
             ' the reading whenever the reading is 1 or more, and it is never below 1. Example:
             ' target 380, factor 1000, reading 400 gives 950, which is accepted. A reading of 250
             ' gives 1520, which is refused.
-            JZDataBuf(0) = CType((NumericUpDown21.Value() * RXishu.GenVolt2(3) / (Math.Abs(RValue.GenVolt(3) - 1) + 1)), UInt16)
+            JZDataBuf(0) = CType(Math.Min(NumericUpDown21.Value() * RXishu.GenVolt2(3) / (Math.Abs(RValue.GenVolt(3) - 1) + 1), UInt16.MaxValue), UInt16)
             ' Only factors from 700 to 1300 are written, and 1000 is the value the reset button
-            ' writes. The UInt16 conversion runs before this check, so a result below 0 or above
-            ' 65535 raises OverflowException instead of showing the message.
+            ' writes. A result above 65535 (a small reading) is held at 65535 before the UInt16
+            ' conversion, so this check refuses it too.
             If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
@@ -371,7 +371,7 @@ Partial Public Class FrmMain
             ' slot. It is set only after the range check, so a refused value is never queued.
             ComCmd.WriteJZData = 3 + CompanyJZAddr
         Else
-            JZDataBuf(0) = CType((NumericUpDown21.Value() * RXishu.GenVolt1(3) / (Math.Abs(RValue.GenVolt(3) - 1) + 1)), UInt16)
+            JZDataBuf(0) = CType(Math.Min(NumericUpDown21.Value() * RXishu.GenVolt1(3) / (Math.Abs(RValue.GenVolt(3) - 1) + 1), UInt16.MaxValue), UInt16)
             If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
@@ -388,14 +388,14 @@ Partial Public Class FrmMain
 
 
         If RealTimeData(9) = 4000 Then
-            JZDataBuf(0) = CType((NumericUpDown22.Value() * RXishu.GenVolt2(4) / (Math.Abs(RValue.GenVolt(4) - 1) + 1)), UInt16)
+            JZDataBuf(0) = CType(Math.Min(NumericUpDown22.Value() * RXishu.GenVolt2(4) / (Math.Abs(RValue.GenVolt(4) - 1) + 1), UInt16.MaxValue), UInt16)
             If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
             End If
             ComCmd.WriteJZData = 4 + CompanyJZAddr
         Else
-            JZDataBuf(0) = CType((NumericUpDown22.Value() * RXishu.GenVolt1(4) / (Math.Abs(RValue.GenVolt(4) - 1) + 1)), UInt16)
+            JZDataBuf(0) = CType(Math.Min(NumericUpDown22.Value() * RXishu.GenVolt1(4) / (Math.Abs(RValue.GenVolt(4) - 1) + 1), UInt16.MaxValue), UInt16)
             If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
@@ -410,14 +410,14 @@ Partial Public Class FrmMain
         ReDim JZDataBuf(0)
 
         If RealTimeData(9) = 4000 Then
-            JZDataBuf(0) = CType((NumericUpDown23.Value() * RXishu.GenVolt2(5) / (Math.Abs(RValue.GenVolt(5) - 1) + 1)), UInt16)
+            JZDataBuf(0) = CType(Math.Min(NumericUpDown23.Value() * RXishu.GenVolt2(5) / (Math.Abs(RValue.GenVolt(5) - 1) + 1), UInt16.MaxValue), UInt16)
             If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
             End If
             ComCmd.WriteJZData = 5 + CompanyJZAddr
         Else
-            JZDataBuf(0) = CType((NumericUpDown23.Value() * RXishu.GenVolt1(5) / (Math.Abs(RValue.GenVolt(5) - 1) + 1)), UInt16)
+            JZDataBuf(0) = CType(Math.Min(NumericUpDown23.Value() * RXishu.GenVolt1(5) / (Math.Abs(RValue.GenVolt(5) - 1) + 1), UInt16.MaxValue), UInt16)
             If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
@@ -478,7 +478,7 @@ Partial Public Class FrmMain
 
         ' The entry is in amps and the reading is in tenths of an amp, hence the × 10. For
         ' example, entering 5.0 A against a raw reading of 50 keeps the factor unchanged.
-        JZDataBuf(0) = CType((NumericUpDown15.Value() * 10 * RXishu.Current(0) / (Math.Abs(RValue.Current(0) - 1) + 1)), UInt16)
+        JZDataBuf(0) = CType(Math.Min(NumericUpDown15.Value() * 10 * RXishu.Current(0) / (Math.Abs(RValue.Current(0) - 1) + 1), UInt16.MaxValue), UInt16)
         If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
             MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
             Exit Sub
@@ -493,7 +493,7 @@ Partial Public Class FrmMain
         If (RValue.Current(1) = 0) = True Then Exit Sub
         ReDim JZDataBuf(0)
 
-        JZDataBuf(0) = CType((NumericUpDown14.Value() * 10 * RXishu.Current(1) / (Math.Abs(RValue.Current(1) - 1) + 1)), UInt16)
+        JZDataBuf(0) = CType(Math.Min(NumericUpDown14.Value() * 10 * RXishu.Current(1) / (Math.Abs(RValue.Current(1) - 1) + 1), UInt16.MaxValue), UInt16)
         If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
             MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
             Exit Sub
@@ -506,7 +506,7 @@ Partial Public Class FrmMain
         If (RValue.Current(2) = 0) = True Then Exit Sub
         ReDim JZDataBuf(0)
 
-        JZDataBuf(0) = CType((NumericUpDown13.Value() * 10 * RXishu.Current(2) / (Math.Abs(RValue.Current(2) - 1) + 1)), UInt16)
+        JZDataBuf(0) = CType(Math.Min(NumericUpDown13.Value() * 10 * RXishu.Current(2) / (Math.Abs(RValue.Current(2) - 1) + 1), UInt16.MaxValue), UInt16)
         If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
             MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
             Exit Sub

@@ -186,6 +186,17 @@ Public Class SerialTests
                    Ui.Main.Button47.PerformClick()
                End Sub)
         Assert.Equal({Info(info_Text.误差太大_不能写入)}, Ui.Messages)
+        ' A small reading gives a factor past 65535, which is refused too.
+        Line.SetInputs("uab=3", "ia=3")
+        Line.WaitFor(Function() Ui.Main.Label98.Text = "3" AndAlso Ui.Main.Label111.Text = "0.3")
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Ui.Main.NumericUpDown21.Value = 380
+                   Ui.Main.Button46.PerformClick()
+                   Ui.Main.Button9.PerformClick()
+               End Sub)
+        Assert.Equal({Info(info_Text.误差太大_不能写入), Info(info_Text.误差太大_不能写入)}, Ui.Messages)
+        Line.SetInputs("uab=400", "ia=500")
         ' The default and step buttons write their factors.
         For Each b In {"Button29", "Button30", "Button40"}
             Dim button = CType(GetType(FrmMain).GetProperty(b, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(Ui.Main), Button)
