@@ -105,26 +105,34 @@ RetureFalse:
                 If ComCmd.WConfig = False Then
                     FrmMain.ToolStripProgressBar1.Value = 60
                 End If
+            Else
+                Exit Function
             End If
         Else
             If ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, Mod_ComProtocol.EngineAddr, 9) Then
                 If ComCmd.WConfig = False Then
                     FrmMain.ToolStripProgressBar1.Value = 60
                 End If
+            Else
+                Exit Function
             End If
         End If
         If ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, Mod_ComProtocol.LoadAddr, 3) Then
             If ComCmd.WConfig = False Then
                 FrmMain.ToolStripProgressBar1.Value = 80
             End If
+        Else
+            Exit Function
         End If
         '-----------------读取生产者信息
         If ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, Mod_ComProtocol.ModuleAddr, 5) Then
             If ComCmd.WConfig = False Then
                 FrmMain.ToolStripProgressBar1.Value = 90
             End If
+        Else
+            Exit Function
         End If
-        ' This returns True once the port opens, even if a read failed.
+        ' This returns True only when every block was read.
         ReadModConfig = True
     End Function
     ''' <summary>
@@ -333,10 +341,12 @@ NEXT01:
             ReadInByte = ReadInByte - 1
         Loop Until ReadInByte <= 0
         '-----------如果总的数据量大于MaxDataLeng且不是单次写或者功能码是6，就循环采集或者发送数据
-        If DataLeng > MaxDataLeng And FunNum <> ModbusFunNums.ReadInputRegs And FunNum <> ModbusFunNums.WriteSingle And FunNum <> ModbusFunNums.WriteMulty Then
+        ' A chunk that failed all its attempts ends the transfer.
+        If ReadDataOK And DataLeng > MaxDataLeng And FunNum <> ModbusFunNums.ReadInputRegs And FunNum <> ModbusFunNums.WriteSingle And FunNum <> ModbusFunNums.WriteMulty Then
             DataIndex = DataIndex + MaxDataLeng
             DataLeng = DataLeng - MaxDataLeng
             ByteNum = 0
+            ReadInByte = 3
             GoTo 1200
         End If
 RET_FALSE:

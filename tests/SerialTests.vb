@@ -252,6 +252,23 @@ Public Class SerialTests
     End Sub
 
     <Fact>
+    Public Sub AFailedBlockFailsTheRead()
+        ' Registers 8880 to 8999 are refused, so the first chunk of 120 fails and the rest is not asked for.
+        Dim mark = Line.Requests().Length
+        Assert.False(Alone(Function() ReadWriteData(1, 3, 8880, 130, 0)))
+        Assert.DoesNotContain("read 9000 10", Line.Requests().Skip(mark))
+        ' No module answers at address 2.
+        Assert.False(Alone(Function()
+                               ModAddr = 2
+                               Try
+                                   Return ReadModConfig()
+                               Finally
+                                   ModAddr = 1
+                               End Try
+                           End Function))
+    End Sub
+
+    <Fact>
     Public Sub EngineBlockLengthFollowsSoftwareVersion()
         For Each version In {18, 19}
             Dim mark = Line.Requests().Length
