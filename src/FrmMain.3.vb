@@ -384,7 +384,7 @@ Partial Public Class FrmMain
             End If
 
             ' The year is stored as two digits and shown after a literal "20".
-            Label84.Text = "20" & String.Format(CStr(CUInt(RealTimeData(67))), "00") & "-" & String.Format(CStr(CUInt(RealTimeData(68))), "00") & "-" & String.Format(CStr(CUInt(RealTimeData(69))), "00")
+            Label84.Text = "20" & Format(CUInt(RealTimeData(67)), "00") & "-" & Format(CUInt(RealTimeData(68)), "00") & "-" & Format(CUInt(RealTimeData(69)), "00")
 
             Electrical()
             InputState()
@@ -445,7 +445,7 @@ Partial Public Class FrmMain
             Label203.Text = String.Format(CStr(((RealTimeData(49) << 16) + (RealTimeData(48))) / 10), "0.0") 'RC_KVAR
 
             ' This value goes through Cint16 and is scaled by 100, unlike the tenths used above.
-            Label141.Text = String.Format(CStr(Cint16(RealTimeData(53)) / 100), "0.00") ' Fg PF
+            Label141.Text = Format(Cint16(RealTimeData(53)) / 100, "0.00") ' Fg PF
             '油
             Label_HPD_PT1_Value.Text = CStr(CUInt(RealTimeData(76))) & "%"
             Label_HPD_PT2_Value.Text = CStr(CUInt(RealTimeData(77))) & "s"
@@ -691,8 +691,8 @@ Partial Public Class FrmMain
             TrackBar10.Value = IndataConfig(9)
 
             Label9.Text = TrackBar6.Value & "V"
-            ' The frequency setting is in tenths: 500 shows as 50Hz.
-            Label23.Text = String.Format(CStr(TrackBar5.Value / 10), "0.0") & "Hz"
+            ' The frequency setting is in tenths: 500 shows as 50.0Hz.
+            Label23.Text = Format(TrackBar5.Value / 10, "0.0") & "Hz"
             Label28.Text = TrackBar8.Value & "V"
             Label26.Text = TrackBar7.Value & "V"
             Label40.Text = TrackBar9.Value & "%"

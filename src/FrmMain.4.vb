@@ -33,7 +33,7 @@ Partial Public Class FrmMain
     Private Sub TrackBar5_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar5.Scroll, TrackBar5.ValueChanged
         ' TrackBar5 counts tenths of a hertz: 505 shows as 50.5 Hz.
         NumericUpDown5.Value = String.Format((TrackBar5.Value / 10), "0.0")
-        Label23.Text = String.Format((TrackBar5.Value / 10), "0.0") & "Hz"
+        Label23.Text = Format((TrackBar5.Value / 10), "0.0") & "Hz"
     End Sub
 
     Private Sub TrackBar8_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar8.Scroll, TrackBar8.ValueChanged
@@ -250,9 +250,9 @@ Partial Public Class FrmMain
         Label109.Text = RValue.Current(1) / 10
         Label106.Text = RValue.Current(2) / 10
 
-        Label127.Text = String.Format(RValue.PFM(0) / 100, "#0.000")
-        Label123.Text = String.Format(RValue.PFM(1) / 100, "#0.000")
-        Label121.Text = String.Format(RValue.PFM(2) / 100, "#0.000")
+        Label127.Text = Format(RValue.PFM(0) / 100, "#0.000")
+        Label123.Text = Format(RValue.PFM(1) / 100, "#0.000")
+        Label121.Text = Format(RValue.PFM(2) / 100, "#0.000")
         ' This uses the same 4000 selector as the calibration buttons. GensACSystem = 1 shows
         ' elements 0 to 2, and any other value shows 3 to 5.
         If RealTimeData(9) = 4000 Then

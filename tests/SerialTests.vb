@@ -93,7 +93,7 @@ Public Class SerialTests
                    Assert.Equal("####°", f.Label280.Text)
                    Assert.Equal("50", f.Label239.Text)
                    Assert.Equal("27.7", f.Label250.Text)
-                   Assert.Equal("0.8", f.Label141.Text)
+                   Assert.Equal("0.80", f.Label141.Text)
                    Assert.Equal("50%", f.Label_HPD_PT1_Value.Text)
                    Assert.Equal(Drawing.Color.FromArgb(255, 0, 0).ToArgb(), Pixel(f.PictureBox21.Image).ToArgb())
                    Assert.NotEqual(Drawing.Color.FromArgb(255, 0, 0).ToArgb(), Pixel(f.PictureBox32.Image).ToArgb())
@@ -113,7 +113,7 @@ Public Class SerialTests
         Ui.Run(Sub()
                    Assert.Equal("HPD300", Ui.Main.Label85.Text)
                    Assert.Equal("V 1.0", Ui.Main.Label80.Text)
-                   Assert.Equal("2024-6-1", Ui.Main.Label84.Text)
+                   Assert.Equal("2024-06-01", Ui.Main.Label84.Text)
                End Sub)
     End Sub
 
