@@ -255,7 +255,7 @@ Partial Public Class FrmMain
     ' Values outside 1 to 254, and text that is not a number (Val gives 0), fall back to address
     ' 1.
     ModAddr = IIf(Val(ToolStripTextBox3.Text) > 254 Or Val(ToolStripTextBox3.Text) < 1, 1, Val(ToolStripTextBox3.Text))
-    If ToolStripTextBox3.Text <> Str(ModAddr) Then ToolStripTextBox3.Text = ModAddr
+    If ToolStripTextBox3.Text <> CStr(ModAddr) Then ToolStripTextBox3.Text = ModAddr
   End Sub
 
   Public Sub ComCheck()
@@ -311,7 +311,7 @@ Partial Public Class FrmMain
   End Sub
 
   Private Sub 端口UToolStripMenuItem_DropDownOpening(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 端口UToolStripMenuItem.DropDownOpening
-    端口UToolStripMenuItem.DropDownItems(ToolStripSplitButton1.SelectedIndex).Select()
+    If ToolStripSplitButton1.SelectedIndex >= 0 Then 端口UToolStripMenuItem.DropDownItems(ToolStripSplitButton1.SelectedIndex).Select()
   End Sub
 
   Private Sub ToolStripSplitButton1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton1.SelectedIndexChanged
