@@ -20,7 +20,7 @@ Partial Public Class FrmMain
     Public Function GetPage(ByVal WebUrl As String) As String
         Dim MACAddr As String
         Dim MyWebRequest As HttpWebRequest
-        Dim MyWebResponse As HttpWebResponse
+        Dim MyWebResponse As HttpWebResponse = Nothing
         Dim url As String
         Dim MyUri As Uri
         url = WebUrl
@@ -63,6 +63,7 @@ Partial Public Class FrmMain
             GetPage = MACAddr
         Catch ex As Exception
             ' An empty result with NetErr = True is a failed request, not a page without a link.
+            If MyWebResponse IsNot Nothing Then MyWebResponse.Close()
             NetErr = True
             GetPage = MACAddr
         End Try
