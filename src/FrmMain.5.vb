@@ -89,7 +89,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    '电压_电压(单相A) +
+    '电压_电压(单相A) -
     Private Sub Button41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button41.Click
         If Define.ComCmd.WriteJZData <> 0 Then Exit Sub
         ' Only one word is sent. It goes to the single offset chosen below.
@@ -131,7 +131,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    '电压_电压(单相A) -
+    '电压_电压(单相A) +
     Private Sub Button40_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button40.Click
         If Define.ComCmd.WriteJZData <> 0 Then Exit Sub
         Define.JZDataBuf = New UInt16(0) {}
