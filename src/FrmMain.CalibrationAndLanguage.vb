@@ -345,22 +345,22 @@ Partial Public Class FrmMain
                 Define.InitValue(0) = "HPD300"
                 Common.ReadWriteData(Define.ModAddr, 6, 1200, u, 7)
                 ' The configuration page is reloaded so it shows the newly chosen model.
-                Me.TabPage1_Click(TabPage配置选项, e)
+                Me.TabPage配置选项_Enter(TabPage配置选项, e)
             Case 1
                 u = 302
                 Define.InitValue(0) = "HFT300"
                 Common.ReadWriteData(Define.ModAddr, 6, 1200, u, 7)
-                Me.TabPage1_Click(TabPage配置选项, e)
+                Me.TabPage配置选项_Enter(TabPage配置选项, e)
             Case 2
                 u = 303
                 Define.InitValue(0) = "HVD300"
                 Common.ReadWriteData(Define.ModAddr, 6, 1200, u, 7)
-                Me.TabPage1_Click(TabPage配置选项, e)
+                Me.TabPage配置选项_Enter(TabPage配置选项, e)
             Case 3
                 u = 304
                 Define.InitValue(0) = "HOC300"
                 Common.ReadWriteData(Define.ModAddr, 6, 1200, u, 7)
-                Me.TabPage1_Click(TabPage配置选项, e)
+                Me.TabPage配置选项_Enter(TabPage配置选项, e)
         End Select
 
     End Sub
@@ -411,7 +411,7 @@ Partial Public Class FrmMain
                 Common.changeLanguage("zh-CN", Me)
             End If
             ' The configuration page is reloaded so its contents are rebuilt in the new language.
-            Me.TabPage1_Click(Me.TabPage配置选项, e)
+            Me.TabPage配置选项_Enter(Me.TabPage配置选项, e)
         Catch ex As Exception
             ' The menu check marks are already flipped when an exception is shown here.
             MsgBox(ex.Message)
@@ -431,7 +431,7 @@ Partial Public Class FrmMain
                 Common.changeLanguage("en-US", Me)
             End If
             ' The page is reloaded after the culture change so its text follows the new language.
-            Me.TabPage1_Click(Me.TabPage配置选项, e)
+            Me.TabPage配置选项_Enter(Me.TabPage配置选项, e)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

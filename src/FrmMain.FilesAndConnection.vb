@@ -117,7 +117,7 @@ Partial Public Class FrmMain
           FileClose(FNum)
           ReadWriteFlag = True
           RefreshForm()
-          TabPage1_Click(TabPage配置选项, e)
+          TabPage配置选项_Enter(TabPage配置选项, e)
 
         Else
           MsgBox(Info(info_Text.文件类型错误), MsgBoxStyle.Exclamation, Info(info_Text.提示))
@@ -133,7 +133,7 @@ Partial Public Class FrmMain
 
   End Sub
 
-  Private Sub ExitToolsStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+  Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
     Close()
   End Sub
 
@@ -208,14 +208,14 @@ Partial Public Class FrmMain
     ChangeTabPages()
 
     TabControl1.SelectTab(TabPage配置选项)
-    TabPage1_Click(TabPage配置选项, e)
+    TabPage配置选项_Enter(TabPage配置选项, e)
     WindowState = FormWindowState.Normal
     If InitValue(1) = 0 Then
       changeLanguage("zh-CN", Me)
     Else
       changeLanguage("en-US", Me)
     End If
-    TabPage1_Click(TabPage配置选项, e)
+    TabPage配置选项_Enter(TabPage配置选项, e)
     Text = InitValue(0) & "  V" & Application.ProductVersion
 
   End Sub
@@ -297,7 +297,7 @@ Partial Public Class FrmMain
 
 
   End Sub
-  Private Sub 端口UToolStripMenuItem_DropDownItemClicked_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 端口UToolStripMenuItem.DropDownItemClicked
+  Private Sub 端口UToolStripMenuItem_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 端口UToolStripMenuItem.DropDownItemClicked
     Dim k As Integer
     For k = 0 To 端口UToolStripMenuItem.DropDownItems.Count - 1
 
@@ -543,7 +543,7 @@ Partial Public Class FrmMain
 
   End Sub
 
-  Private Sub 密码修改ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 操作权限ToolStripMenuItem.Click
+  Private Sub 操作权限ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 操作权限ToolStripMenuItem.Click
 
     If InPW.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
 

@@ -121,7 +121,7 @@ Partial Public Class FrmMain
 
         End If
         ' This runs whether or not the dialog was confirmed.
-        TabPage1_Click(TabPage配置选项, e)
+        TabPage配置选项_Enter(TabPage配置选项, e)
     End Sub
 
     Private Sub NewHVD300_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HVD300ToolStripMenuItem.Click, HVD300ToolStripMenuItem1.Click
@@ -168,7 +168,7 @@ Partial Public Class FrmMain
             End If
         End If
 
-        TabPage1_Click(TabPage配置选项, e)
+        TabPage配置选项_Enter(TabPage配置选项, e)
     End Sub
 
     Private Sub NewHFT300_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HFT300ToolStripMenuItem.Click, HFT300ToolStripMenuItem1.Click
@@ -214,7 +214,7 @@ Partial Public Class FrmMain
                 WindowState = FormWindowState.Normal
             End If
         End If
-        TabPage1_Click(TabPage配置选项, e)
+        TabPage配置选项_Enter(TabPage配置选项, e)
     End Sub
 
     Private Sub NewHOC300_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HOC300ToolStripMenuItem.Click, HOC300ToolStripMenuItem1.Click
@@ -261,20 +261,20 @@ Partial Public Class FrmMain
                 WindowState = FormWindowState.Normal
             End If
         End If
-        TabPage1_Click(TabPage配置选项, e)
+        TabPage配置选项_Enter(TabPage配置选项, e)
     End Sub
 
     ''' <summary>
     ''' Entering any model page turns on the mode-config and calibration reads and starts Timer1.
     ''' Leaving clears both flags but does not stop Timer1.
     ''' </summary>
-    Private Sub TabPage2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPageHFT300.Enter, TabPageHOC300.Enter, TabPageHVD300.Enter, TabPageHPD300.Enter
+    Private Sub ModelPage_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPageHFT300.Enter, TabPageHOC300.Enter, TabPageHVD300.Enter, TabPageHPD300.Enter
         ComCmd.RModeConfig = True
         ComCmd.ReadJZData = True
         Timer1.Enabled = True
     End Sub
 
-    Private Sub TabPage2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPageHFT300.Leave, TabPageHOC300.Leave, TabPageHVD300.Leave, TabPageHPD300.Leave
+    Private Sub ModelPage_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPageHFT300.Leave, TabPageHOC300.Leave, TabPageHVD300.Leave, TabPageHPD300.Leave
         ComCmd.RModeConfig = False
         ComCmd.ReadJZData = False
     End Sub
@@ -520,13 +520,13 @@ Partial Public Class FrmMain
         End If
 
     End Sub
-    Private Sub TabPage3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage校准数据.Enter
+    Private Sub TabPage校准数据_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage校准数据.Enter
         LoadData()
     End Sub
     ''' <summary>
     ''' Leaving stops Timer2 and the calibration read but leaves RModeConfig set.
     ''' </summary>
-    Private Sub TabPage3_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage校准数据.Leave
+    Private Sub TabPage校准数据_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage校准数据.Leave
 
         Timer2.Enabled = False
         ComCmd.ReadJZData = False
@@ -581,10 +581,10 @@ Partial Public Class FrmMain
     ''' <summary>
     ''' WriteValue runs on every leave, regardless of ReadWriteFlag.
     ''' </summary>
-    Private Sub TabPage1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage配置选项.Leave
+    Private Sub TabPage配置选项_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage配置选项.Leave
         WriteValue()
     End Sub
-    Public Sub TabPage1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage配置选项.Enter
+    Public Sub TabPage配置选项_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage配置选项.Enter
         ' The items are rebuilt on every entry and must exist before ReadValue1 sets
         ' SelectedIndex. The order is 2 then 1, so IndataConfig(17) = 0 selects 2.
         ComboBox9.Items.Clear()

@@ -233,7 +233,7 @@ Module HGM7200MainF
                     FrmMain.RefreshForm()
                     If WriteConfig() Then
                         MsgBox(Info(ParaSet.info_Text.模块配置写入完成), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
-                        FrmMain.TabPage1_Click(FrmMain.TabPage配置选项, Nothing)
+                        FrmMain.TabPage配置选项_Enter(FrmMain.TabPage配置选项, Nothing)
                        
                     Else
                         MsgBox(Info(ParaSet.info_Text.写入数据失败), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
