@@ -18,7 +18,7 @@ Partial Public Class FrmMain
     ''' string means no line matched or the request failed, and NetErr tells those two apart.
     ''' </summary>
     Public Function GetPage(ByVal WebUrl As String) As String
-        Dim MACAddr As String
+        Dim VersionText As String
         Dim MyWebRequest As HttpWebRequest
         Dim MyWebResponse As HttpWebResponse = Nothing
         Dim url As String
@@ -26,14 +26,14 @@ Partial Public Class FrmMain
         url = WebUrl
         MyUri = New Uri(url)
         Dim regexStr As String
-        Dim readStr As String
+        Dim LinkPrefix As String
         Dim myRegex As System.Text.RegularExpressions.Regex
         ' The lazy (.*?) stops at the first `.rar"` on the line, so only the first link on a line
         ' is taken.
         regexStr = "soft/shuomingshu/HXX300(.*?).rar" & Chr(34)
-        readStr = "soft/shuomingshu/HXX300"
+        LinkPrefix = "soft/shuomingshu/HXX300"
         myRegex = New System.Text.RegularExpressions.Regex(regexStr, RegexOptions.Multiline)
-        MACAddr = ""
+        VersionText = ""
         Try
             MyWebRequest = CType(WebRequest.Create(MyUri), HttpWebRequest)
             MyWebRequest.Method = "GET"
@@ -43,29 +43,29 @@ Partial Public Class FrmMain
             ' pattern.
             Dim sr As IO.StreamReader = New System.IO.StreamReader(MyWebResponse.GetResponseStream(), System.Text.Encoding.GetEncoding("GB2312"))
             While Not sr.EndOfStream
-                MACAddr = sr.ReadLine()
-                If (myRegex.IsMatch(MACAddr)) Then
-                    MACAddr = myRegex.Match(MACAddr).Value
-                    If Not MACAddr.Contains(".rar" & Chr(34)) Then
+                VersionText = sr.ReadLine()
+                If (myRegex.IsMatch(VersionText)) Then
+                    VersionText = myRegex.Match(VersionText).Value
+                    If Not VersionText.Contains(".rar" & Chr(34)) Then
                         Continue While
                     End If
-                    MACAddr = MACAddr.Replace(readStr, "")
-                    MACAddr = MACAddr.Replace(".rar" & Chr(34), "")
+                    VersionText = VersionText.Replace(LinkPrefix, "")
+                    VersionText = VersionText.Replace(".rar" & Chr(34), "")
                     Exit While
                 End If
 
-                ' Each line read replaces MACAddr, so it is cleared when the line has no link. If
-                ' no line matches, the result is an empty string.
-                MACAddr = ""
+                ' Each line read replaces VersionText, so it is cleared when the line has no link.
+                ' If no line matches, the result is an empty string.
+                VersionText = ""
             End While
             MyWebResponse.Close()
             NetErr = False
-            GetPage = MACAddr
+            GetPage = VersionText
         Catch ex As Exception
             ' An empty result with NetErr = True is a failed request, not a page without a link.
             If MyWebResponse IsNot Nothing Then MyWebResponse.Close()
             NetErr = True
-            GetPage = MACAddr
+            GetPage = VersionText
         End Try
     End Function
     ''' <summary>

@@ -59,7 +59,7 @@ Module HGM7200MainF
     Public Function WriteConfig() As Boolean
         Dim i As Short
         Dim Addr As UInt16 = 0
-        Dim Temp As Boolean = False
+        Dim SkipRegister As Boolean = False
         Dim WriteComplete As Boolean = False
         If Com_Hold Then
             Exit Function
@@ -69,7 +69,7 @@ Module HGM7200MainF
                 If i < 10 Then
                     Addr = EngineAddr + i
                     If i >= 9 And RealTimeData(65) < 19 Then
-                        Temp = True
+                        SkipRegister = True
                     End If
                 End If
                 If i >= 10 And i < 13 Then
@@ -79,11 +79,11 @@ Module HGM7200MainF
                 If i >= 13 And i < 18 Then
                     Addr = ModuleAddr + i - 13
                     If i = 13 Then
-                        Temp = True
+                        SkipRegister = True
                     End If
                 End If
 
-                If Temp = False Then
+                If SkipRegister = False Then
                     If Not ReadWriteData(ModAddr, 6, Addr, IndataConfig(i), 0) Then 'command,len,addr
                         ' On Retry, i -= 1 is undone by Next, so the same register is tried again.
                         ' Any other answer stops the loop short of 100 and the function returns
@@ -95,7 +95,7 @@ Module HGM7200MainF
                         End If
                     End If
                 Else
-                    Temp = False
+                    SkipRegister = False
 
                 End If
             ElseIf CancelFlag = 0 Then

@@ -13,10 +13,10 @@ Public Class LanguageHelper
             System.Threading.Thread.CurrentThread.CurrentUICulture = System.Globalization.CultureInfo.GetCultureInfo(languageName)
             System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.GetCultureInfo(languageName)
             ' Resources are looked up by control Name against frm's type.
-            Dim factory As New System.ComponentModel.ComponentResourceManager(frm.GetType())
-            ApplyResouce(FrmMain.MenuStrip, factory)
-            ApplyResouce(FrmMain.ToolStrip, factory)
-            ApplyResouce(FrmMain.StatusStrip, factory)
+            Dim resources As New System.ComponentModel.ComponentResourceManager(frm.GetType())
+            ApplyResouce(FrmMain.MenuStrip, resources)
+            ApplyResouce(FrmMain.ToolStrip, resources)
+            ApplyResouce(FrmMain.StatusStrip, resources)
             Return True
         Catch ex As Exception
             Return False
