@@ -802,7 +802,6 @@ RET_FALSE:
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SaveConfig()
-        Dim InLine As String = ""   '逐行读取
         Dim NumC As Byte = 0    '读取语言及端口
         Dim FileN As String = Application.StartupPath & "\Init.ini"
         Dim FileNo As Integer

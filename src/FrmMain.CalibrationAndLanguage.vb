@@ -334,32 +334,27 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim u As Integer
         ' Each model index maps to the code 301–304 and is written with the same call. If nothing
         ' is selected, no case matches and nothing is sent.
         Select Case Me.ModuleNameComboBox.SelectedIndex
             Case 0
-                u = 301
                 ' The model name is stored before the write. The page refresh that follows reads
                 ' it.
                 Define.InitValue(0) = "HPD300"
-                Common.ReadWriteData(Define.ModAddr, 6, 1200, u, 7)
+                Common.ReadWriteData(Define.ModAddr, 6, 1200, 301, 7)
                 ' The configuration page is reloaded so it shows the newly chosen model.
                 Me.TabPage配置选项_Enter(TabPage配置选项, e)
             Case 1
-                u = 302
                 Define.InitValue(0) = "HFT300"
-                Common.ReadWriteData(Define.ModAddr, 6, 1200, u, 7)
+                Common.ReadWriteData(Define.ModAddr, 6, 1200, 302, 7)
                 Me.TabPage配置选项_Enter(TabPage配置选项, e)
             Case 2
-                u = 303
                 Define.InitValue(0) = "HVD300"
-                Common.ReadWriteData(Define.ModAddr, 6, 1200, u, 7)
+                Common.ReadWriteData(Define.ModAddr, 6, 1200, 303, 7)
                 Me.TabPage配置选项_Enter(TabPage配置选项, e)
             Case 3
-                u = 304
                 Define.InitValue(0) = "HOC300"
-                Common.ReadWriteData(Define.ModAddr, 6, 1200, u, 7)
+                Common.ReadWriteData(Define.ModAddr, 6, 1200, 304, 7)
                 Me.TabPage配置选项_Enter(TabPage配置选项, e)
         End Select
 

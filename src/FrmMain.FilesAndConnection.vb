@@ -7,7 +7,6 @@ Partial Public Class FrmMain
     Dim FNum As Integer
     Dim openDialog As New OpenFileDialog
     Dim fileName As String = ""
-    Dim rowcount As UInt16 = 0
     Dim ReadNum As UInt16 = 0
     Dim displaystring As String = ""
     Dim ReadCount As UInt16
@@ -262,7 +261,6 @@ Partial Public Class FrmMain
     ' Every error in this method is skipped, so a port that fails to list or open raises no
     ' message.
     On Error Resume Next
-    Dim icom As Byte
     Dim i As Integer
     Dim allcom As Array
     端口UToolStripMenuItem.DropDownItems.Clear()
@@ -506,11 +504,7 @@ Partial Public Class FrmMain
 
   Private Sub 另存为ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 另存为ToolStripMenuItem.Click
 
-    Dim rownum As Integer
     Dim SaveDialog As New SaveFileDialog
-
-    rownum = 0
-    Dim j As Integer = 0
 
     With SaveDialog
       .FileName = ""
@@ -570,7 +564,7 @@ Partial Public Class FrmMain
 
   Private Sub 检测更新ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 检测更新ToolStripMenuItem.Click
     Dim Webstrings As String
-    Dim SoftVer As String = Application.ProductVersion.ToString '这里获取软件的实际版本
+    Dim SoftVer As String = Application.ProductVersion '这里获取软件的实际版本
     Dim SoftMsg As MsgBoxResult
     If My.Computer.Network.IsAvailable = False Then
 

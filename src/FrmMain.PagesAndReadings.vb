@@ -21,10 +21,8 @@ Partial Public Class FrmMain
         Dim VersionText As String
         Dim MyWebRequest As HttpWebRequest
         Dim MyWebResponse As HttpWebResponse = Nothing
-        Dim url As String
         Dim MyUri As Uri
-        url = WebUrl
-        MyUri = New Uri(url)
+        MyUri = New Uri(WebUrl)
         Dim regexStr As String
         Dim LinkPrefix As String
         Dim myRegex As System.Text.RegularExpressions.Regex
@@ -78,12 +76,9 @@ Partial Public Class FrmMain
 
         response = MsgBox(Info(info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Info(info_Text.警告))
         If response = MsgBoxResult.Ok Then
-            Dim StringModel As String = ""
-
-            StringModel = "HPD300"
             ' The model name goes into InitValue(0) before the defaults are loaded and copied into
             ' IndataConfig, which the options tab then reads.
-            InitValue(0) = StringModel
+            InitValue(0) = "HPD300"
 
             Initial_Value.IndataConfig_Init()
             InitConfig.CopyTo(IndataConfig, 0)
@@ -129,10 +124,7 @@ Partial Public Class FrmMain
 
         response = MsgBox(Info(info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Info(info_Text.警告)) '" 新建文件警告"
         If response = MsgBoxResult.Ok Then
-            Dim StringModel As String = ""
-
-            StringModel = "HVD300"
-            InitValue(0) = StringModel
+            InitValue(0) = "HVD300"
             Initial_Value.IndataConfig_Init()
             InitConfig.CopyTo(IndataConfig, 0)
 
@@ -176,10 +168,7 @@ Partial Public Class FrmMain
 
         response = MsgBox(Info(info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Info(info_Text.警告)) '" 新建文件警告"
         If response = MsgBoxResult.Ok Then
-            Dim StringModel As String = ""
-
-            StringModel = "HFT300"
-            InitValue(0) = StringModel
+            InitValue(0) = "HFT300"
             Initial_Value.IndataConfig_Init()
             InitConfig.CopyTo(IndataConfig, 0)
 
@@ -222,10 +211,7 @@ Partial Public Class FrmMain
 
         response = MsgBox(Info(info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Info(info_Text.警告)) '" 新建文件警告"
         If response = MsgBoxResult.Ok Then
-            Dim StringModel As String = ""
-
-            StringModel = "HOC300"
-            InitValue(0) = StringModel
+            InitValue(0) = "HOC300"
             Initial_Value.IndataConfig_Init()
             InitConfig.CopyTo(IndataConfig, 0)
 
@@ -385,7 +371,7 @@ Partial Public Class FrmMain
             End If
 
             ' The year is stored as two digits and shown after a literal "20".
-            Label84.Text = "20" & Format(CUInt(RealTimeData(67)), "00") & "-" & Format(CUInt(RealTimeData(68)), "00") & "-" & Format(CUInt(RealTimeData(69)), "00")
+            Label84.Text = "20" & Format(RealTimeData(67), "00") & "-" & Format(RealTimeData(68), "00") & "-" & Format(RealTimeData(69), "00")
 
             Electrical()
             InputState()
@@ -401,18 +387,17 @@ Partial Public Class FrmMain
 
         If RealTimeControlType = "HPD300" Then
             'GCB
-            Label190.Text = CStr(CUInt(RealTimeData(0))) & "V" 'UAB
-            Label193.Text = CStr(CUInt(RealTimeData(1))) & "V" 'UBC
-            Label200.Text = CStr(CUInt(RealTimeData(2))) & "V" 'UCA
+            Label190.Text = CStr(RealTimeData(0)) & "V" 'UAB
+            Label193.Text = CStr(RealTimeData(1)) & "V" 'UBC
+            Label200.Text = CStr(RealTimeData(2)) & "V" 'UCA
 
-            ' 32767 and 32766 are special values, shown as "++++" and "####". They are checked
-            ' before CUInt is applied to the angle.
+            ' 32767 and 32766 are special values, shown as "++++" and "####" instead of the angle.
             If RealTimeData(6) = 32767 Then
                 Label276.Text = "++++" & "°"
             ElseIf RealTimeData(6) = 32766 Then
                 Label276.Text = "####" & "°"
             Else
-                Label276.Text = CStr(CUInt(RealTimeData(6))) & "°"
+                Label276.Text = CStr(RealTimeData(6)) & "°"
             End If
 
             If RealTimeData(7) = 32767 Then
@@ -420,14 +405,14 @@ Partial Public Class FrmMain
             ElseIf RealTimeData(7) = 32766 Then
                 Label280.Text = "####" & "°"
             Else
-                Label280.Text = CStr(CUInt(RealTimeData(7))) & "°"
+                Label280.Text = CStr(RealTimeData(7)) & "°"
             End If
             If RealTimeData(8) = 32767 Then
                 Label275.Text = "++++" & "°"
             ElseIf RealTimeData(8) = 32766 Then
                 Label275.Text = "####" & "°"
             Else
-                Label275.Text = CStr(CUInt(RealTimeData(8))) & "°"
+                Label275.Text = CStr(RealTimeData(8)) & "°"
             End If
 
             ' Frequency is in tenths: a raw 503 shows as 50.3Hz.
@@ -448,17 +433,17 @@ Partial Public Class FrmMain
             ' This value goes through Cint16 and is scaled by 100, unlike the tenths used above.
             Label141.Text = Format(Cint16(RealTimeData(53)) / 100, "0.00") ' Fg PF
             '油
-            Label_HPD_PT1_Value.Text = CStr(CUInt(RealTimeData(76))) & "%"
-            Label_HPD_PT2_Value.Text = CStr(CUInt(RealTimeData(77))) & "s"
-            Label_HPD_PT3_Value.Text = CStr(CUInt(RealTimeData(78))) & "%"
-            Label_HPD_PT4_Value.Text = CStr(CUInt(RealTimeData(80))) & "s"
+            Label_HPD_PT1_Value.Text = CStr(RealTimeData(76)) & "%"
+            Label_HPD_PT2_Value.Text = CStr(RealTimeData(77)) & "s"
+            Label_HPD_PT3_Value.Text = CStr(RealTimeData(78)) & "%"
+            Label_HPD_PT4_Value.Text = CStr(RealTimeData(80)) & "s"
 
 
         ElseIf RealTimeControlType = "HVD300" Then
             'GCB
-            Label301.Text = CStr(CUInt(RealTimeData(0))) & "V" 'UAB
-            Label304.Text = CStr(CUInt(RealTimeData(1))) & "V" 'UBC
-            Label310.Text = CStr(CUInt(RealTimeData(2))) & "V" 'UCA
+            Label301.Text = CStr(RealTimeData(0)) & "V" 'UAB
+            Label304.Text = CStr(RealTimeData(1)) & "V" 'UBC
+            Label310.Text = CStr(RealTimeData(2)) & "V" 'UCA
 
             Label300.Text = String.Format(CStr(RealTimeData(9) / 10), "0.0") & "Hz" 'Freq
 
@@ -467,7 +452,7 @@ Partial Public Class FrmMain
             ElseIf RealTimeData(6) = 32766 Then
                 Label184.Text = "####" & "°"
             Else
-                Label184.Text = CStr(CUInt(RealTimeData(6))) & "°"
+                Label184.Text = CStr(RealTimeData(6)) & "°"
             End If
 
             If RealTimeData(7) = 32767 Then
@@ -475,21 +460,21 @@ Partial Public Class FrmMain
             ElseIf RealTimeData(7) = 32766 Then
                 Label283.Text = "####" & "°"
             Else
-                Label283.Text = CStr(CUInt(RealTimeData(7))) & "°"
+                Label283.Text = CStr(RealTimeData(7)) & "°"
             End If
             If RealTimeData(8) = 32767 Then
                 Label183.Text = "++++" & "°"
             ElseIf RealTimeData(8) = 32766 Then
                 Label183.Text = "####" & "°"
             Else
-                Label183.Text = CStr(CUInt(RealTimeData(8))) & "°"
+                Label183.Text = CStr(RealTimeData(8)) & "°"
             End If
 
             'PID
-            Label_HVD_PT1_Value.Text = CStr(CUInt(RealTimeData(76))) & "%"
-            Label_HVD_PT2_Value.Text = CStr(CUInt(RealTimeData(77))) & "s"
-            Label_HVD_PT3_Value.Text = CStr(CUInt(RealTimeData(78))) & "%"
-            Label_HVD_PT4_Value.Text = CStr(CUInt(RealTimeData(80))) & "s"
+            Label_HVD_PT1_Value.Text = CStr(RealTimeData(76)) & "%"
+            Label_HVD_PT2_Value.Text = CStr(RealTimeData(77)) & "s"
+            Label_HVD_PT3_Value.Text = CStr(RealTimeData(78)) & "%"
+            Label_HVD_PT4_Value.Text = CStr(RealTimeData(80)) & "s"
 
 
         ElseIf RealTimeControlType = "HOC300" Then
@@ -503,19 +488,19 @@ Partial Public Class FrmMain
 
             'PID
 
-            Label_HOC_PT1_Value.Text = CStr(CUInt(RealTimeData(76))) & "%"
-            Label_HOC_PT2_Value.Text = CStr(CUInt(RealTimeData(77))) & "s"
-            Label_HOC_PT3_Value.Text = CStr(CUInt(RealTimeData(78))) & "%"
-            Label_HOC_PT4_Value.Text = CStr(CUInt(RealTimeData(80))) & "s"
+            Label_HOC_PT1_Value.Text = CStr(RealTimeData(76)) & "%"
+            Label_HOC_PT2_Value.Text = CStr(RealTimeData(77)) & "s"
+            Label_HOC_PT3_Value.Text = CStr(RealTimeData(78)) & "%"
+            Label_HOC_PT4_Value.Text = CStr(RealTimeData(80)) & "s"
 
         ElseIf RealTimeControlType = "HFT300" Then
             Label401.Text = String.Format(CStr(RealTimeData(9) / 10), "0.0") & "Hz" 'Freq
 
             'PID
-            Label_HFT_PT1_Value.Text = CStr(CUInt(RealTimeData(76))) & "%"
-            Label_HFT_PT2_Value.Text = CStr(CUInt(RealTimeData(77))) & "s"
-            Label_HFT_PT3_Value.Text = CStr(CUInt(RealTimeData(78))) & "%"
-            Label_HFT_PT4_Value.Text = CStr(CUInt(RealTimeData(80))) & "s"
+            Label_HFT_PT1_Value.Text = CStr(RealTimeData(76)) & "%"
+            Label_HFT_PT2_Value.Text = CStr(RealTimeData(77)) & "s"
+            Label_HFT_PT3_Value.Text = CStr(RealTimeData(78)) & "%"
+            Label_HFT_PT4_Value.Text = CStr(RealTimeData(80)) & "s"
 
         End If
 

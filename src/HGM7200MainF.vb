@@ -262,7 +262,7 @@ Module HGM7200MainF
                     Exit Sub
                 End If
                 ' Reads the 29 calibration registers into JZSJData(0..28).
-                If Not ReadWriteData(ModAddr, 3, CType(CompanyJZAddr, UInt16), 29, 0) Then
+                If Not ReadWriteData(ModAddr, 3, CompanyJZAddr, 29, 0) Then
                     WorkNum = 0
                     Exit Sub
                 End If
