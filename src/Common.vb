@@ -99,8 +99,8 @@ RetureFalse:
             Exit Function
         End If
         '-----------------读取模块配置
-        If RealTimeData(65) >= EngineType.MTU Then
-            If ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, Mod_ComProtocol.EngineAddr, 10) Then
+        If RealTimeData(JianKongData.控制器软件版本) >= EngineType.MTU Then
+            If ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, Mod_ComProtocol.EngineAddr, Config_Engine.总数) Then
                 ' Progress updates are skipped while a configuration write is running.
                 If ComCmd.WConfig = False Then
                     FrmMain.ToolStripProgressBar1.Value = 60
@@ -109,7 +109,7 @@ RetureFalse:
                 Exit Function
             End If
         Else
-            If ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, Mod_ComProtocol.EngineAddr, 9) Then
+            If ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, Mod_ComProtocol.EngineAddr, Config_Engine.总数 - 1) Then
                 If ComCmd.WConfig = False Then
                     FrmMain.ToolStripProgressBar1.Value = 60
                 End If
@@ -117,7 +117,7 @@ RetureFalse:
                 Exit Function
             End If
         End If
-        If ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, Mod_ComProtocol.LoadAddr, 3) Then
+        If ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, Mod_ComProtocol.LoadAddr, Config_Load.总数) Then
             If ComCmd.WConfig = False Then
                 FrmMain.ToolStripProgressBar1.Value = 80
             End If
@@ -125,7 +125,7 @@ RetureFalse:
             Exit Function
         End If
         '-----------------读取生产者信息
-        If ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, Mod_ComProtocol.ModuleAddr, 5) Then
+        If ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, Mod_ComProtocol.ModuleAddr, Config_Module.总数) Then
             If ComCmd.WConfig = False Then
                 FrmMain.ToolStripProgressBar1.Value = 90
             End If
@@ -316,9 +316,9 @@ NEXT01:
                         Case Mod_ComProtocol.EngineAddr, 0
                             InitAddr = 0
                         Case Mod_ComProtocol.LoadAddr
-                            InitAddr = 10
+                            InitAddr = HPD300_PY1
                         Case Mod_ComProtocol.ModuleAddr
-                            InitAddr = 13
+                            InitAddr = HPD300_PY2
                     End Select
                 End If
                 If FunNum = ModbusFunNums.ReadInputRegs Then

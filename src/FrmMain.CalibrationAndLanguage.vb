@@ -49,7 +49,7 @@ Partial Public Class FrmMain
         End If
         ' The command is set only after all three buffer words are filled. A nonzero value is what
         ' the other handlers treat as a pending write.
-        Define.ComCmd.WriteJZData = (12 + CompanyJZAddr)
+        Define.ComCmd.WriteJZData = (CompanyJZ.IA系数 + CompanyJZAddr)
     End Sub
 
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
@@ -59,32 +59,32 @@ Partial Public Class FrmMain
         Define.JZDataBuf(0) = 1000
         Define.JZDataBuf(1) = 1000
         Define.JZDataBuf(2) = 1000
-        Define.ComCmd.WriteJZData = (12 + CompanyJZAddr)
+        Define.ComCmd.WriteJZData = (CompanyJZ.IA系数 + CompanyJZAddr)
     End Sub
     Private Sub Button42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button42.Click
         If Define.ComCmd.WriteJZData <> 0 Then Exit Sub
         Define.JZDataBuf = New UInt16(2) {}
         ' When RealTimeData(9) is 4000, the PFG2 coefficients are used, at offsets 22–28.
         ' Otherwise the PFG1 coefficients are used, at offsets 16–21.
-        If Define.RealTimeData(9) = 4000 Then
+        If Define.RealTimeData(JianKongData.发电频率) = 4000 Then
             ' In this mode the reset value is 1100; in the other mode it is 1000. Three words are
             ' sent, starting at the phase A offset.
             Define.JZDataBuf(0) = 1100
             Define.JZDataBuf(1) = 1100
             Define.JZDataBuf(2) = 1100
             If GensACSystem = 1 Then
-                Define.ComCmd.WriteJZData = (26 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P3L2 + CompanyJZAddr)
             Else
-                Define.ComCmd.WriteJZData = (22 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P4L2 + CompanyJZAddr)
             End If
         Else
             Define.JZDataBuf(0) = 1000
             Define.JZDataBuf(1) = 1000
             Define.JZDataBuf(2) = 1000
             If GensACSystem = 1 Then
-                Define.ComCmd.WriteJZData = (19 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P3L1 + CompanyJZAddr)
             Else
-                Define.ComCmd.WriteJZData = (16 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P4L1 + CompanyJZAddr)
             End If
         End If
     End Sub
@@ -94,7 +94,7 @@ Partial Public Class FrmMain
         If Define.ComCmd.WriteJZData <> 0 Then Exit Sub
         ' Only one word is sent. It goes to the single offset chosen below.
         Define.JZDataBuf = New UInt16(0) {}
-        If Define.RealTimeData(9) = 4000 Then
+        If Define.RealTimeData(JianKongData.发电频率) = 4000 Then
             If GensACSystem = 1 Then
                 ' This handler lowers the phase A coefficient by one count.
                 Define.JZDataBuf(0) = RXishu.PFG2(0) - 1
@@ -103,14 +103,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (26 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P3L2 + CompanyJZAddr)
             Else
                 Define.JZDataBuf(0) = RXishu.PFG2(3) - 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (22 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P4L2 + CompanyJZAddr)
             End If
         Else
             If GensACSystem = 1 Then
@@ -119,14 +119,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (19 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P3L1 + CompanyJZAddr)
             Else
                 Define.JZDataBuf(0) = RXishu.PFG1(3) - 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (16 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P4L1 + CompanyJZAddr)
             End If
         End If
     End Sub
@@ -135,7 +135,7 @@ Partial Public Class FrmMain
     Private Sub Button40_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button40.Click
         If Define.ComCmd.WriteJZData <> 0 Then Exit Sub
         Define.JZDataBuf = New UInt16(0) {}
-        If Define.RealTimeData(9) = 4000 Then
+        If Define.RealTimeData(JianKongData.发电频率) = 4000 Then
             If GensACSystem = 1 Then
                 ' This handler raises the phase A coefficient by one count.
                 Define.JZDataBuf(0) = RXishu.PFG2(0) + 1
@@ -143,14 +143,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (26 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P3L2 + CompanyJZAddr)
             Else
                 Define.JZDataBuf(0) = RXishu.PFG2(3) + 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (22 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P4L2 + CompanyJZAddr)
             End If
         Else
             If GensACSystem = 1 Then
@@ -159,14 +159,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (19 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P3L1 + CompanyJZAddr)
             Else
                 Define.JZDataBuf(0) = RXishu.PFG1(3) + 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (16 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电A相功率因数系数3P4L1 + CompanyJZAddr)
             End If
         End If
     End Sub
@@ -175,7 +175,7 @@ Partial Public Class FrmMain
     Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         If Define.ComCmd.WriteJZData <> 0 Then Exit Sub
         Define.JZDataBuf = New UInt16(0) {}
-        If Define.RealTimeData(9) = 4000 Then
+        If Define.RealTimeData(JianKongData.发电频率) = 4000 Then
             If GensACSystem = 1 Then
                 ' This handler lowers the phase B coefficient by one count, at offsets 17, 20, 23
                 ' or 27.
@@ -184,14 +184,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (27 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电B相功率因数系数3P3L2 + CompanyJZAddr)
             Else
                 Define.JZDataBuf(0) = RXishu.PFG2(4) - 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (23 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电B相功率因数系数3P4L2 + CompanyJZAddr)
             End If
         Else
             If GensACSystem = 1 Then
@@ -200,14 +200,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (20 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电B相功率因数系数3P3L1 + CompanyJZAddr)
             Else
                 Define.JZDataBuf(0) = RXishu.PFG1(4) - 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (17 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电B相功率因数系数3P4L1 + CompanyJZAddr)
             End If
         End If
     End Sub
@@ -216,7 +216,7 @@ Partial Public Class FrmMain
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         If Define.ComCmd.WriteJZData <> 0 Then Exit Sub
         Define.JZDataBuf = New UInt16(0) {}
-        If Define.RealTimeData(9) = 4000 Then
+        If Define.RealTimeData(JianKongData.发电频率) = 4000 Then
             If GensACSystem = 1 Then
                 ' This handler raises the phase B coefficient by one count.
                 Define.JZDataBuf(0) = RXishu.PFG2(1) + 1
@@ -224,14 +224,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (27 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电B相功率因数系数3P3L2 + CompanyJZAddr)
             Else
                 Define.JZDataBuf(0) = RXishu.PFG2(4) + 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (23 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电B相功率因数系数3P4L2 + CompanyJZAddr)
             End If
         Else
             If GensACSystem = 1 Then
@@ -240,14 +240,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (20 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电B相功率因数系数3P3L1 + CompanyJZAddr)
             Else
                 Define.JZDataBuf(0) = RXishu.PFG1(4) + 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (17 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电B相功率因数系数3P4L1 + CompanyJZAddr)
             End If
         End If
     End Sub
@@ -256,7 +256,7 @@ Partial Public Class FrmMain
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         If Define.ComCmd.WriteJZData <> 0 Then Exit Sub
         Define.JZDataBuf = New UInt16(0) {}
-        If Define.RealTimeData(9) = 4000 Then
+        If Define.RealTimeData(JianKongData.发电频率) = 4000 Then
             If GensACSystem = 1 Then
                 ' This handler lowers the phase C coefficient by one count, at offsets 18, 21, 24
                 ' or 28.
@@ -265,14 +265,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (28 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电C相功率因数系数3P3L2 + CompanyJZAddr)
             Else
                 Define.JZDataBuf(0) = RXishu.PFG2(5) - 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (24 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电C相功率因数系数3P4L2 + CompanyJZAddr)
             End If
         Else
             If GensACSystem = 1 Then  '三相四线
@@ -281,14 +281,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (21 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电C相功率因数系数3P3L1 + CompanyJZAddr)
             Else '三相三线
                 Define.JZDataBuf(0) = RXishu.PFG1(5) - 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (18 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电C相功率因数系数3P4L1 + CompanyJZAddr)
             End If
         End If
     End Sub
@@ -297,7 +297,7 @@ Partial Public Class FrmMain
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         If Define.ComCmd.WriteJZData <> 0 Then Exit Sub
         Define.JZDataBuf = New UInt16(0) {}
-        If Define.RealTimeData(9) = 4000 Then
+        If Define.RealTimeData(JianKongData.发电频率) = 4000 Then
             If GensACSystem = 1 Then
                 ' This handler raises the phase C coefficient by one count.
                 Define.JZDataBuf(0) = RXishu.PFG2(2) + 1
@@ -305,14 +305,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (28 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电C相功率因数系数3P3L2 + CompanyJZAddr)
             Else
                 Define.JZDataBuf(0) = RXishu.PFG2(5) + 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (24 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电C相功率因数系数3P4L2 + CompanyJZAddr)
             End If
         Else
             If GensACSystem = 1 Then
@@ -321,14 +321,14 @@ Partial Public Class FrmMain
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (21 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电C相功率因数系数3P3L1 + CompanyJZAddr)
             Else
                 Define.JZDataBuf(0) = RXishu.PFG1(5) + 1
                 If Define.JZDataBuf(0) < 0 Or Define.JZDataBuf(0) > 5000 Then
                     MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
-                Define.ComCmd.WriteJZData = (18 + CompanyJZAddr)
+                Define.ComCmd.WriteJZData = (CompanyJZ.发电C相功率因数系数3P4L1 + CompanyJZAddr)
             End If
         End If
     End Sub
@@ -341,20 +341,20 @@ Partial Public Class FrmMain
                 ' The model name is stored before the write. The page refresh that follows reads
                 ' it.
                 Define.InitValue(0) = "HPD300"
-                Common.ReadWriteData(Define.ModAddr, 6, 1200, 301, 7)
+                Common.ReadWriteData(Define.ModAddr, ModbusFunNums.WriteSingle, ModuleAddr, 301, 7)
                 ' The configuration page is reloaded so it shows the newly chosen model.
                 Me.TabPage配置选项_Enter(TabPage配置选项, e)
             Case 1
                 Define.InitValue(0) = "HFT300"
-                Common.ReadWriteData(Define.ModAddr, 6, 1200, 302, 7)
+                Common.ReadWriteData(Define.ModAddr, ModbusFunNums.WriteSingle, ModuleAddr, 302, 7)
                 Me.TabPage配置选项_Enter(TabPage配置选项, e)
             Case 2
                 Define.InitValue(0) = "HVD300"
-                Common.ReadWriteData(Define.ModAddr, 6, 1200, 303, 7)
+                Common.ReadWriteData(Define.ModAddr, ModbusFunNums.WriteSingle, ModuleAddr, 303, 7)
                 Me.TabPage配置选项_Enter(TabPage配置选项, e)
             Case 3
                 Define.InitValue(0) = "HOC300"
-                Common.ReadWriteData(Define.ModAddr, 6, 1200, 304, 7)
+                Common.ReadWriteData(Define.ModAddr, ModbusFunNums.WriteSingle, ModuleAddr, 304, 7)
                 Me.TabPage配置选项_Enter(TabPage配置选项, e)
         End Select
 

@@ -196,50 +196,50 @@ Partial Public Class FrmMain
         End If
         ' Readings and factors are copied into RValue and RXishu on every tick, and the
         ' calibration buttons compute from these copies.
-        RValue.GenVolt(3) = RealTimeData(0)
-        RValue.GenVolt(4) = RealTimeData(1)
-        RValue.GenVolt(5) = RealTimeData(2)
-        RValue.PFM(0) = RealTimeData(50)
-        RValue.PFM(1) = RealTimeData(51)
-        RValue.PFM(2) = RealTimeData(52)
-        RValue.Current(0) = RealTimeData(13)
-        RValue.Current(1) = RealTimeData(14)
-        RValue.Current(2) = RealTimeData(15)
-        RValue.SensorD(0) = RealTimeData(72)
+        RValue.GenVolt(3) = RealTimeData(JianKongData.发电UAB)
+        RValue.GenVolt(4) = RealTimeData(JianKongData.发电UBC)
+        RValue.GenVolt(5) = RealTimeData(JianKongData.发电UCA)
+        RValue.PFM(0) = RealTimeData(JianKongData.A相功率因数)
+        RValue.PFM(1) = RealTimeData(JianKongData.B相功率因数)
+        RValue.PFM(2) = RealTimeData(JianKongData.C相功率因数)
+        RValue.Current(0) = RealTimeData(JianKongData.A相电流)
+        RValue.Current(1) = RealTimeData(JianKongData.B相电流)
+        RValue.Current(2) = RealTimeData(JianKongData.C相电流)
+        RValue.SensorD(0) = RealTimeData(JianKongData.电池电压)
 
         ' Elements 3 to 5 of each set come from the lower JZSJData indexes and elements 0 to 2
         ' from the higher ones. The write offsets in the button handlers follow the JZSJData
         ' index, not the element number.
-        RXishu.GenVolt1(0) = JZSJData(6)
-        RXishu.GenVolt1(1) = JZSJData(7)
-        RXishu.GenVolt1(2) = JZSJData(8)
-        RXishu.GenVolt1(3) = JZSJData(0)
-        RXishu.GenVolt1(4) = JZSJData(1)
-        RXishu.GenVolt1(5) = JZSJData(2)
-        RXishu.GenVolt2(0) = JZSJData(9)
-        RXishu.GenVolt2(1) = JZSJData(10)
-        RXishu.GenVolt2(2) = JZSJData(11)
-        RXishu.GenVolt2(3) = JZSJData(3)
-        RXishu.GenVolt2(4) = JZSJData(4)
-        RXishu.GenVolt2(5) = JZSJData(5)
+        RXishu.GenVolt1(0) = JZSJData(CompanyJZ.UA1系数)
+        RXishu.GenVolt1(1) = JZSJData(CompanyJZ.UB1系数)
+        RXishu.GenVolt1(2) = JZSJData(CompanyJZ.UC1系数)
+        RXishu.GenVolt1(3) = JZSJData(CompanyJZ.UAB1系数)
+        RXishu.GenVolt1(4) = JZSJData(CompanyJZ.UBC1系数)
+        RXishu.GenVolt1(5) = JZSJData(CompanyJZ.UCA1系数)
+        RXishu.GenVolt2(0) = JZSJData(CompanyJZ.UA2系数)
+        RXishu.GenVolt2(1) = JZSJData(CompanyJZ.UB2系数)
+        RXishu.GenVolt2(2) = JZSJData(CompanyJZ.UC2系数)
+        RXishu.GenVolt2(3) = JZSJData(CompanyJZ.UAB2系数)
+        RXishu.GenVolt2(4) = JZSJData(CompanyJZ.UBC2系数)
+        RXishu.GenVolt2(5) = JZSJData(CompanyJZ.UCA2系数)
 
-        RXishu.PFG1(0) = JZSJData(19)
-        RXishu.PFG1(1) = JZSJData(20)
-        RXishu.PFG1(2) = JZSJData(21)
-        RXishu.PFG1(3) = JZSJData(16)
-        RXishu.PFG1(4) = JZSJData(17)
-        RXishu.PFG1(5) = JZSJData(18)
-        RXishu.PFG2(0) = JZSJData(26)
-        RXishu.PFG2(1) = JZSJData(27)
-        RXishu.PFG2(2) = JZSJData(28)
-        RXishu.PFG2(3) = JZSJData(22)
-        RXishu.PFG2(4) = JZSJData(23)
-        RXishu.PFG2(5) = JZSJData(24)
-        RXishu.Current(0) = JZSJData(12)
-        RXishu.Current(1) = JZSJData(13)
-        RXishu.Current(2) = JZSJData(14)
-        RXishu.Current(3) = JZSJData(15)
-        RXishu.SensorD(0) = JZSJData(25)
+        RXishu.PFG1(0) = JZSJData(CompanyJZ.发电A相功率因数系数3P3L1)
+        RXishu.PFG1(1) = JZSJData(CompanyJZ.发电B相功率因数系数3P3L1)
+        RXishu.PFG1(2) = JZSJData(CompanyJZ.发电C相功率因数系数3P3L1)
+        RXishu.PFG1(3) = JZSJData(CompanyJZ.发电A相功率因数系数3P4L1)
+        RXishu.PFG1(4) = JZSJData(CompanyJZ.发电B相功率因数系数3P4L1)
+        RXishu.PFG1(5) = JZSJData(CompanyJZ.发电C相功率因数系数3P4L1)
+        RXishu.PFG2(0) = JZSJData(CompanyJZ.发电A相功率因数系数3P3L2)
+        RXishu.PFG2(1) = JZSJData(CompanyJZ.发电B相功率因数系数3P3L2)
+        RXishu.PFG2(2) = JZSJData(CompanyJZ.发电C相功率因数系数3P3L2)
+        RXishu.PFG2(3) = JZSJData(CompanyJZ.发电A相功率因数系数3P4L2)
+        RXishu.PFG2(4) = JZSJData(CompanyJZ.发电B相功率因数系数3P4L2)
+        RXishu.PFG2(5) = JZSJData(CompanyJZ.发电C相功率因数系数3P4L2)
+        RXishu.Current(0) = JZSJData(CompanyJZ.IA系数)
+        RXishu.Current(1) = JZSJData(CompanyJZ.IB系数)
+        RXishu.Current(2) = JZSJData(CompanyJZ.IC系数)
+        RXishu.Current(3) = JZSJData(CompanyJZ.IN系数)
+        RXishu.SensorD(0) = JZSJData(CompanyJZ.电池电压系数)
 
         Label98.Text = RValue.GenVolt(3)
         Label100.Text = RValue.GenVolt(4)
@@ -255,7 +255,7 @@ Partial Public Class FrmMain
         Label121.Text = Format(RValue.PFM(2) / 100, "#0.000")
         ' This uses the same 4000 selector as the calibration buttons. GensACSystem = 1 shows
         ' elements 0 to 2, and any other value shows 3 to 5.
-        If RealTimeData(9) = 4000 Then
+        If RealTimeData(JianKongData.发电频率) = 4000 Then
             If GensACSystem = 1 Then
                 Label120.Text = RXishu.PFG2(0)
                 Label119.Text = RXishu.PFG2(1)
@@ -352,7 +352,7 @@ Partial Public Class FrmMain
         ' RealTimeData(9) = 4000 selects the second coefficient set (GenVolt2, offsets 3 to 5),
         ' and any other value uses GenVolt1 with offsets 0 to 2. This must agree with the same
         ' test in Timer2_Tick that chooses which factors are shown.
-        If RealTimeData(9) = 4000 Then
+        If RealTimeData(JianKongData.发电频率) = 4000 Then
             ' New factor = target × current factor ÷ reading. The divisor |reading − 1| + 1 equals
             ' the reading whenever the reading is 1 or more, and it is never below 1. Example:
             ' target 380, factor 1000, reading 400 gives 950, which is accepted. A reading of 250
@@ -369,7 +369,7 @@ Partial Public Class FrmMain
             ' The number added to CompanyJZAddr equals the JZSJData index the factor was read from
             ' (GenVolt2(3) comes from JZSJData(3)), so the read and the write address the same
             ' slot. It is set only after the range check, so a refused value is never queued.
-            ComCmd.WriteJZData = 3 + CompanyJZAddr
+            ComCmd.WriteJZData = CompanyJZ.UAB2系数 + CompanyJZAddr
         Else
             JZDataBuf(0) = CType(Math.Min(NumericUpDown21.Value() * RXishu.GenVolt1(3) / (Math.Abs(RValue.GenVolt(3) - 1) + 1), UInt16.MaxValue), UInt16)
             If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
@@ -377,7 +377,7 @@ Partial Public Class FrmMain
                 Exit Sub
             End If
 
-            ComCmd.WriteJZData = 0 + CompanyJZAddr
+            ComCmd.WriteJZData = CompanyJZ.UAB1系数 + CompanyJZAddr
         End If
 
     End Sub
@@ -387,20 +387,20 @@ Partial Public Class FrmMain
         ReDim JZDataBuf(0)
 
 
-        If RealTimeData(9) = 4000 Then
+        If RealTimeData(JianKongData.发电频率) = 4000 Then
             JZDataBuf(0) = CType(Math.Min(NumericUpDown22.Value() * RXishu.GenVolt2(4) / (Math.Abs(RValue.GenVolt(4) - 1) + 1), UInt16.MaxValue), UInt16)
             If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
             End If
-            ComCmd.WriteJZData = 4 + CompanyJZAddr
+            ComCmd.WriteJZData = CompanyJZ.UBC2系数 + CompanyJZAddr
         Else
             JZDataBuf(0) = CType(Math.Min(NumericUpDown22.Value() * RXishu.GenVolt1(4) / (Math.Abs(RValue.GenVolt(4) - 1) + 1), UInt16.MaxValue), UInt16)
             If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
             End If
-            ComCmd.WriteJZData = 1 + CompanyJZAddr
+            ComCmd.WriteJZData = CompanyJZ.UBC1系数 + CompanyJZAddr
         End If
 
     End Sub
@@ -409,20 +409,20 @@ Partial Public Class FrmMain
         If (RValue.GenVolt(5) = 0) = True Then Exit Sub
         ReDim JZDataBuf(0)
 
-        If RealTimeData(9) = 4000 Then
+        If RealTimeData(JianKongData.发电频率) = 4000 Then
             JZDataBuf(0) = CType(Math.Min(NumericUpDown23.Value() * RXishu.GenVolt2(5) / (Math.Abs(RValue.GenVolt(5) - 1) + 1), UInt16.MaxValue), UInt16)
             If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
             End If
-            ComCmd.WriteJZData = 5 + CompanyJZAddr
+            ComCmd.WriteJZData = CompanyJZ.UCA2系数 + CompanyJZAddr
         Else
             JZDataBuf(0) = CType(Math.Min(NumericUpDown23.Value() * RXishu.GenVolt1(5) / (Math.Abs(RValue.GenVolt(5) - 1) + 1), UInt16.MaxValue), UInt16)
             If (JZDataBuf(0) < 700 Or JZDataBuf(0) > 1300) Then
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
             End If
-            ComCmd.WriteJZData = 2 + CompanyJZAddr
+            ComCmd.WriteJZData = CompanyJZ.UCA1系数 + CompanyJZAddr
 
         End If
 
@@ -432,7 +432,7 @@ Partial Public Class FrmMain
         If (RValue.GenVolt(3) = 0) = True Then Exit Sub
         ReDim JZDataBuf(2)
 
-        If RealTimeData(9) = 4000 Then
+        If RealTimeData(JianKongData.发电频率) = 4000 Then
             JZDataBuf(0) = CType((NumericUpDown21.Value() * RXishu.GenVolt2(3) / (Math.Abs(RValue.GenVolt(3) - 1) + 1)), UInt16)
             JZDataBuf(1) = CType((NumericUpDown22.Value() * RXishu.GenVolt2(4) / (Math.Abs(RValue.GenVolt(4) - 1) + 1)), UInt16)
             JZDataBuf(2) = CType((NumericUpDown23.Value() * RXishu.GenVolt2(5) / (Math.Abs(RValue.GenVolt(5) - 1) + 1)), UInt16)
@@ -440,7 +440,7 @@ Partial Public Class FrmMain
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
             End If
-            ComCmd.WriteJZData = 3 + CompanyJZAddr
+            ComCmd.WriteJZData = CompanyJZ.UAB2系数 + CompanyJZAddr
         Else
             JZDataBuf(0) = CType((NumericUpDown21.Value() * RXishu.GenVolt1(3) / (Math.Abs(RValue.GenVolt(3) - 1) + 1)), UInt16)
             JZDataBuf(1) = CType((NumericUpDown22.Value() * RXishu.GenVolt1(4) / (Math.Abs(RValue.GenVolt(4) - 1) + 1)), UInt16)
@@ -449,7 +449,7 @@ Partial Public Class FrmMain
                 MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
                 Exit Sub
             End If
-            ComCmd.WriteJZData = 0 + CompanyJZAddr
+            ComCmd.WriteJZData = CompanyJZ.UAB1系数 + CompanyJZAddr
         End If
 
 
@@ -463,10 +463,10 @@ Partial Public Class FrmMain
         JZDataBuf(0) = 1000
         JZDataBuf(1) = 1000
         JZDataBuf(2) = 1000
-        If RealTimeData(9) = 4000 Then
-            ComCmd.WriteJZData = 3 + CompanyJZAddr
+        If RealTimeData(JianKongData.发电频率) = 4000 Then
+            ComCmd.WriteJZData = CompanyJZ.UAB2系数 + CompanyJZAddr
         Else
-            ComCmd.WriteJZData = 0 + CompanyJZAddr
+            ComCmd.WriteJZData = CompanyJZ.UAB1系数 + CompanyJZAddr
         End If
 
     End Sub
@@ -484,7 +484,7 @@ Partial Public Class FrmMain
             Exit Sub
         End If
         ' Offset 12 matches JZSJData(12), which is the source of RXishu.Current(0).
-        ComCmd.WriteJZData = 12 + CompanyJZAddr
+        ComCmd.WriteJZData = CompanyJZ.IA系数 + CompanyJZAddr
 
     End Sub
 
@@ -498,7 +498,7 @@ Partial Public Class FrmMain
             MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
             Exit Sub
         End If
-        ComCmd.WriteJZData = 13 + CompanyJZAddr
+        ComCmd.WriteJZData = CompanyJZ.IB系数 + CompanyJZAddr
 
     End Sub
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
@@ -511,7 +511,7 @@ Partial Public Class FrmMain
             MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
             Exit Sub
         End If
-        ComCmd.WriteJZData = 14 + CompanyJZAddr
+        ComCmd.WriteJZData = CompanyJZ.IC系数 + CompanyJZAddr
 
     End Sub
 #End Region

@@ -350,7 +350,7 @@ Partial Public Class FrmMain
         Else
             ' Until RealTimeData(64) is above zero, a "checking type" text is shown and the tab
             ' pages are not switched.
-            If RealTimeData(64) > 0 Then
+            If RealTimeData(JianKongData.控制器型号) > 0 Then
                 RealTimeChangeTabPages()
                 Label85.Text = RealTimeControlType
             Else
@@ -359,19 +359,19 @@ Partial Public Class FrmMain
 
             ' Versions are stored in tenths. CStr drops ".0" from whole numbers, so it is added
             ' back: 12 shows "V 1.2", 10 shows "V 1" plus ".0".
-            If RealTimeData(65) Mod 10 = 0 Then
-                Label81.Text = "V " & String.Format(CStr(RealTimeData(65) / 10), "0.00") & ".0"
+            If RealTimeData(JianKongData.控制器软件版本) Mod 10 = 0 Then
+                Label81.Text = "V " & String.Format(CStr(RealTimeData(JianKongData.控制器软件版本) / 10), "0.00") & ".0"
             Else
-                Label81.Text = "V " & String.Format(CStr(RealTimeData(65) / 10), "0.00")
+                Label81.Text = "V " & String.Format(CStr(RealTimeData(JianKongData.控制器软件版本) / 10), "0.00")
             End If
-            If RealTimeData(66) Mod 10 = 0 Then
-                Label80.Text = "V " & String.Format(CStr(RealTimeData(66) / 10), "0.00") & ".0"
+            If RealTimeData(JianKongData.控制器硬件版本) Mod 10 = 0 Then
+                Label80.Text = "V " & String.Format(CStr(RealTimeData(JianKongData.控制器硬件版本) / 10), "0.00") & ".0"
             Else
-                Label80.Text = "V " & String.Format(CStr(RealTimeData(66) / 10), "0.00")
+                Label80.Text = "V " & String.Format(CStr(RealTimeData(JianKongData.控制器硬件版本) / 10), "0.00")
             End If
 
             ' The year is stored as two digits and shown after a literal "20".
-            Label84.Text = "20" & Format(RealTimeData(67), "00") & "-" & Format(RealTimeData(68), "00") & "-" & Format(RealTimeData(69), "00")
+            Label84.Text = "20" & Format(RealTimeData(JianKongData.发布年), "00") & "-" & Format(RealTimeData(JianKongData.发布月), "00") & "-" & Format(RealTimeData(JianKongData.发布日), "00")
 
             Electrical()
             InputState()
@@ -387,94 +387,94 @@ Partial Public Class FrmMain
 
         If RealTimeControlType = "HPD300" Then
             'GCB
-            Label190.Text = CStr(RealTimeData(0)) & "V" 'UAB
-            Label193.Text = CStr(RealTimeData(1)) & "V" 'UBC
-            Label200.Text = CStr(RealTimeData(2)) & "V" 'UCA
+            Label190.Text = CStr(RealTimeData(JianKongData.发电UAB)) & "V" 'UAB
+            Label193.Text = CStr(RealTimeData(JianKongData.发电UBC)) & "V" 'UBC
+            Label200.Text = CStr(RealTimeData(JianKongData.发电UCA)) & "V" 'UCA
 
             ' 32767 and 32766 are special values, shown as "++++" and "####" instead of the angle.
-            If RealTimeData(6) = 32767 Then
+            If RealTimeData(JianKongData.发电UA相位) = 32767 Then
                 Label276.Text = "++++" & "°"
-            ElseIf RealTimeData(6) = 32766 Then
+            ElseIf RealTimeData(JianKongData.发电UA相位) = 32766 Then
                 Label276.Text = "####" & "°"
             Else
-                Label276.Text = CStr(RealTimeData(6)) & "°"
+                Label276.Text = CStr(RealTimeData(JianKongData.发电UA相位)) & "°"
             End If
 
-            If RealTimeData(7) = 32767 Then
+            If RealTimeData(JianKongData.发电UB相位) = 32767 Then
                 Label280.Text = "++++" & "°"
-            ElseIf RealTimeData(7) = 32766 Then
+            ElseIf RealTimeData(JianKongData.发电UB相位) = 32766 Then
                 Label280.Text = "####" & "°"
             Else
-                Label280.Text = CStr(RealTimeData(7)) & "°"
+                Label280.Text = CStr(RealTimeData(JianKongData.发电UB相位)) & "°"
             End If
-            If RealTimeData(8) = 32767 Then
+            If RealTimeData(JianKongData.发电UC相位) = 32767 Then
                 Label275.Text = "++++" & "°"
-            ElseIf RealTimeData(8) = 32766 Then
+            ElseIf RealTimeData(JianKongData.发电UC相位) = 32766 Then
                 Label275.Text = "####" & "°"
             Else
-                Label275.Text = CStr(RealTimeData(8)) & "°"
+                Label275.Text = CStr(RealTimeData(JianKongData.发电UC相位)) & "°"
             End If
 
             ' Frequency is in tenths: a raw 503 shows as 50.3Hz.
-            Label189.Text = String.Format(CStr(RealTimeData(9) / 10), "0.0") & "Hz" 'Freq
+            Label189.Text = String.Format(CStr(RealTimeData(JianKongData.发电频率) / 10), "0.0") & "Hz" 'Freq
 
-            Label239.Text = String.Format(CStr(RealTimeData(13) / 10), "0.0") 'Fg_PF
+            Label239.Text = String.Format(CStr(RealTimeData(JianKongData.A相电流) / 10), "0.0")
 
             'AC
-            Label243.Text = String.Format(CStr(RealTimeData(14) / 10), "0.0") 'PFM_PF
-            Label238.Text = String.Format(CStr(RealTimeData(15) / 10), "0.0") 'ReversePFG_PF
+            Label243.Text = String.Format(CStr(RealTimeData(JianKongData.B相电流) / 10), "0.0")
+            Label238.Text = String.Format(CStr(RealTimeData(JianKongData.C相电流) / 10), "0.0")
 
             ' Each power value is 32 bits split over two words, with the high word at the odd
             ' index. High 1 and low 4464 give 65536 + 4464 = 70000, which shows as 7000.
-            Label250.Text = String.Format(CStr(((RealTimeData(33) << 16) + (RealTimeData(32))) / 10), "0.0") 'RC_KW
-            Label235.Text = String.Format(CStr(((RealTimeData(41) << 16) + (RealTimeData(40))) / 10), "0.0") 'RC_KVA
-            Label203.Text = String.Format(CStr(((RealTimeData(49) << 16) + (RealTimeData(48))) / 10), "0.0") 'RC_KVAR
+            Label250.Text = String.Format(CStr(((RealTimeData(JianKongData.总有功功率高位) << 16) + (RealTimeData(JianKongData.总有功功率低位))) / 10), "0.0") 'RC_KW
+            Label235.Text = String.Format(CStr(((RealTimeData(JianKongData.总无功功率高位) << 16) + (RealTimeData(JianKongData.总无功功率低位))) / 10), "0.0") 'RC_KVAR
+            Label203.Text = String.Format(CStr(((RealTimeData(JianKongData.总视在功率高位) << 16) + (RealTimeData(JianKongData.总视在功率低位))) / 10), "0.0") 'RC_KVA
 
             ' This value goes through Cint16 and is scaled by 100, unlike the tenths used above.
-            Label141.Text = Format(Cint16(RealTimeData(53)) / 100, "0.00") ' Fg PF
+            Label141.Text = Format(Cint16(RealTimeData(JianKongData.平均功率因数)) / 100, "0.00") ' Fg PF
             '油
-            Label_HPD_PT1_Value.Text = CStr(RealTimeData(76)) & "%"
-            Label_HPD_PT2_Value.Text = CStr(RealTimeData(77)) & "s"
-            Label_HPD_PT3_Value.Text = CStr(RealTimeData(78)) & "%"
-            Label_HPD_PT4_Value.Text = CStr(RealTimeData(80)) & "s"
+            Label_HPD_PT1_Value.Text = CStr(RealTimeData(JianKongData.电位器1值)) & "%"
+            Label_HPD_PT2_Value.Text = CStr(RealTimeData(JianKongData.电位器2值)) & "s"
+            Label_HPD_PT3_Value.Text = CStr(RealTimeData(JianKongData.电位器3值)) & "%"
+            Label_HPD_PT4_Value.Text = CStr(RealTimeData(JianKongData.电位器4值)) & "s"
 
 
         ElseIf RealTimeControlType = "HVD300" Then
             'GCB
-            Label301.Text = CStr(RealTimeData(0)) & "V" 'UAB
-            Label304.Text = CStr(RealTimeData(1)) & "V" 'UBC
-            Label310.Text = CStr(RealTimeData(2)) & "V" 'UCA
+            Label301.Text = CStr(RealTimeData(JianKongData.发电UAB)) & "V" 'UAB
+            Label304.Text = CStr(RealTimeData(JianKongData.发电UBC)) & "V" 'UBC
+            Label310.Text = CStr(RealTimeData(JianKongData.发电UCA)) & "V" 'UCA
 
-            Label300.Text = String.Format(CStr(RealTimeData(9) / 10), "0.0") & "Hz" 'Freq
+            Label300.Text = String.Format(CStr(RealTimeData(JianKongData.发电频率) / 10), "0.0") & "Hz" 'Freq
 
-            If RealTimeData(6) = 32767 Then
+            If RealTimeData(JianKongData.发电UA相位) = 32767 Then
                 Label184.Text = "++++" & "°"
-            ElseIf RealTimeData(6) = 32766 Then
+            ElseIf RealTimeData(JianKongData.发电UA相位) = 32766 Then
                 Label184.Text = "####" & "°"
             Else
-                Label184.Text = CStr(RealTimeData(6)) & "°"
+                Label184.Text = CStr(RealTimeData(JianKongData.发电UA相位)) & "°"
             End If
 
-            If RealTimeData(7) = 32767 Then
+            If RealTimeData(JianKongData.发电UB相位) = 32767 Then
                 Label283.Text = "++++" & "°"
-            ElseIf RealTimeData(7) = 32766 Then
+            ElseIf RealTimeData(JianKongData.发电UB相位) = 32766 Then
                 Label283.Text = "####" & "°"
             Else
-                Label283.Text = CStr(RealTimeData(7)) & "°"
+                Label283.Text = CStr(RealTimeData(JianKongData.发电UB相位)) & "°"
             End If
-            If RealTimeData(8) = 32767 Then
+            If RealTimeData(JianKongData.发电UC相位) = 32767 Then
                 Label183.Text = "++++" & "°"
-            ElseIf RealTimeData(8) = 32766 Then
+            ElseIf RealTimeData(JianKongData.发电UC相位) = 32766 Then
                 Label183.Text = "####" & "°"
             Else
-                Label183.Text = CStr(RealTimeData(8)) & "°"
+                Label183.Text = CStr(RealTimeData(JianKongData.发电UC相位)) & "°"
             End If
 
             'PID
-            Label_HVD_PT1_Value.Text = CStr(RealTimeData(76)) & "%"
-            Label_HVD_PT2_Value.Text = CStr(RealTimeData(77)) & "s"
-            Label_HVD_PT3_Value.Text = CStr(RealTimeData(78)) & "%"
-            Label_HVD_PT4_Value.Text = CStr(RealTimeData(80)) & "s"
+            Label_HVD_PT1_Value.Text = CStr(RealTimeData(JianKongData.电位器1值)) & "%"
+            Label_HVD_PT2_Value.Text = CStr(RealTimeData(JianKongData.电位器2值)) & "s"
+            Label_HVD_PT3_Value.Text = CStr(RealTimeData(JianKongData.电位器3值)) & "%"
+            Label_HVD_PT4_Value.Text = CStr(RealTimeData(JianKongData.电位器4值)) & "s"
 
 
         ElseIf RealTimeControlType = "HOC300" Then
@@ -482,25 +482,25 @@ Partial Public Class FrmMain
 
 
             'AC
-            Label340.Text = String.Format(CStr(RealTimeData(13) / 10), "0.0") 'Fg_PF
-            Label344.Text = String.Format(CStr(RealTimeData(14) / 10), "0.0") 'PFM_PF
-            Label339.Text = String.Format(CStr(RealTimeData(15) / 10), "0.0") 'ReversePFG_PF
+            Label340.Text = String.Format(CStr(RealTimeData(JianKongData.A相电流) / 10), "0.0")
+            Label344.Text = String.Format(CStr(RealTimeData(JianKongData.B相电流) / 10), "0.0")
+            Label339.Text = String.Format(CStr(RealTimeData(JianKongData.C相电流) / 10), "0.0")
 
             'PID
 
-            Label_HOC_PT1_Value.Text = CStr(RealTimeData(76)) & "%"
-            Label_HOC_PT2_Value.Text = CStr(RealTimeData(77)) & "s"
-            Label_HOC_PT3_Value.Text = CStr(RealTimeData(78)) & "%"
-            Label_HOC_PT4_Value.Text = CStr(RealTimeData(80)) & "s"
+            Label_HOC_PT1_Value.Text = CStr(RealTimeData(JianKongData.电位器1值)) & "%"
+            Label_HOC_PT2_Value.Text = CStr(RealTimeData(JianKongData.电位器2值)) & "s"
+            Label_HOC_PT3_Value.Text = CStr(RealTimeData(JianKongData.电位器3值)) & "%"
+            Label_HOC_PT4_Value.Text = CStr(RealTimeData(JianKongData.电位器4值)) & "s"
 
         ElseIf RealTimeControlType = "HFT300" Then
-            Label401.Text = String.Format(CStr(RealTimeData(9) / 10), "0.0") & "Hz" 'Freq
+            Label401.Text = String.Format(CStr(RealTimeData(JianKongData.发电频率) / 10), "0.0") & "Hz" 'Freq
 
             'PID
-            Label_HFT_PT1_Value.Text = CStr(RealTimeData(76)) & "%"
-            Label_HFT_PT2_Value.Text = CStr(RealTimeData(77)) & "s"
-            Label_HFT_PT3_Value.Text = CStr(RealTimeData(78)) & "%"
-            Label_HFT_PT4_Value.Text = CStr(RealTimeData(80)) & "s"
+            Label_HFT_PT1_Value.Text = CStr(RealTimeData(JianKongData.电位器1值)) & "%"
+            Label_HFT_PT2_Value.Text = CStr(RealTimeData(JianKongData.电位器2值)) & "s"
+            Label_HFT_PT3_Value.Text = CStr(RealTimeData(JianKongData.电位器3值)) & "%"
+            Label_HFT_PT4_Value.Text = CStr(RealTimeData(JianKongData.电位器4值)) & "s"
 
         End If
 

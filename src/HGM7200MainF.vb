@@ -8,9 +8,9 @@ Module HGM7200MainF
 
         ReDim IndataConfig(HPD300_PY_Max - 1)
         ReDim ModConfig(HPD300_PY_Max - 1)
-        ReDim BitData(8)
-        ReDim RealTimeData(82)
-        ReDim JZSJData(28)
+        ReDim BitData(JianKongBitData.总数 - 1)
+        ReDim RealTimeData(JianKongData.总数 - 1)
+        ReDim JZSJData(CompanyJZ.总数 - 1)
 
         ReDim GetName(HPD300_PY_Max - 1)
         ReDim InitConfig(HPD300_PY_Max - 1)
@@ -66,25 +66,25 @@ Module HGM7200MainF
         End If
         For i = 0 To IndataConfig.GetLongLength(0) - 1
             If ModConfig(i) <> IndataConfig(i) And CancelFlag <> 0 Then
-                If i < 10 Then
+                If i < HPD300_PY1 Then
                     Addr = EngineAddr + i
-                    If i >= 9 And RealTimeData(65) < 19 Then
+                    If i >= 9 And RealTimeData(JianKongData.控制器软件版本) < EngineType.MTU Then
                         SkipRegister = True
                     End If
                 End If
-                If i >= 10 And i < 13 Then
-                    Addr = LoadAddr + i - 10
+                If i >= HPD300_PY1 And i < HPD300_PY2 Then
+                    Addr = LoadAddr + i - HPD300_PY1
 
                 End If
-                If i >= 13 And i < 18 Then
-                    Addr = ModuleAddr + i - 13
-                    If i = 13 Then
+                If i >= HPD300_PY2 And i < HPD300_PY_Max Then
+                    Addr = ModuleAddr + i - HPD300_PY2
+                    If i = HPD300_PY2 Then
                         SkipRegister = True
                     End If
                 End If
 
                 If SkipRegister = False Then
-                    If Not ReadWriteData(ModAddr, 6, Addr, IndataConfig(i), 0) Then 'command,len,addr
+                    If Not ReadWriteData(ModAddr, ModbusFunNums.WriteSingle, Addr, IndataConfig(i), 0) Then 'command,len,addr
                         ' On Retry, i -= 1 is undone by Next, so the same register is tried again.
                         ' Any other answer stops the loop short of 100 and the function returns
                         ' False.
@@ -147,26 +147,26 @@ Module HGM7200MainF
             Case 2
                 ' Function 3 reads 83 registers into RealTimeData(0..82), then 9 status registers
                 ' from address 0 into BitData.
-                If Not ReadWriteData(ModAddr, 3, JianKongAddr, 83, 0) Then
+                If Not ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, JianKongAddr, JianKongData.总数, 0) Then
                     WorkNum = 0
                     Exit Sub
                 End If
 
-                ReDim RealTimeData(82)
-                For i = 0 To 82
+                ReDim RealTimeData(JianKongData.总数 - 1)
+                For i = 0 To JianKongData.总数 - 1
                     RealTimeData(i) = InData(i)
                 Next
 
-                If Not ReadWriteData(ModAddr, 3, 0, 9, 0) Then
+                If Not ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, 0, JianKongBitData.总数, 0) Then
                     WorkNum = 0
                     Exit Sub
                 End If
-                ReDim BitData(8)
-                For i = 0 To 8
+                ReDim BitData(JianKongBitData.总数 - 1)
+                For i = 0 To JianKongBitData.总数 - 1
                     BitData(i) = InData(i)
                 Next
                 ' Codes other than 301-304 leave the previous model type in place.
-                Select Case RealTimeData(64)
+                Select Case RealTimeData(JianKongData.控制器型号)
                     Case 301
                         RealTimeControlType = C_Type.HPD300
                     Case 302
@@ -257,17 +257,17 @@ Module HGM7200MainF
                 ' set.
                 If ComCmd.ReadJZData = False Then Exit Select
 
-                If Not ReadWriteData(ModAddr, 3, JianKongAddr, 83, 0) Then
+                If Not ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, JianKongAddr, JianKongData.总数, 0) Then
                     WorkNum = 0
                     Exit Sub
                 End If
                 ' Reads the 29 calibration registers into JZSJData(0..28).
-                If Not ReadWriteData(ModAddr, 3, CompanyJZAddr, 29, 0) Then
+                If Not ReadWriteData(ModAddr, ModbusFunNums.ReadHoldRegs, CompanyJZAddr, CompanyJZ.总数, 0) Then
                     WorkNum = 0
                     Exit Sub
                 End If
-                ReDim JZSJData(28)
-                For i = 0 To 28
+                ReDim JZSJData(CompanyJZ.总数 - 1)
+                For i = 0 To CompanyJZ.总数 - 1
                     JZSJData(i) = InData(i)
                 Next
             Case 7
@@ -283,7 +283,7 @@ Module HGM7200MainF
                         ' Example: WriteJZData = &H10100 writes to module 1, registers &H100 + i.
                         ' An address above 255 in the high half makes CByte throw
                         ' OverflowException.
-                        If Not ReadWriteData(CByte(ComCmd.WriteJZData >> 16), 6, (ComCmd.WriteJZData And &HFFFF) + i, JZDataBuf(i), 0) Then
+                        If Not ReadWriteData(CByte(ComCmd.WriteJZData >> 16), ModbusFunNums.WriteSingle, (ComCmd.WriteJZData And &HFFFF) + i, JZDataBuf(i), 0) Then
                             WorkNum = 0
                             ComCmd.WriteJZData = 0
                             Exit Sub

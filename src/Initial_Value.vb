@@ -92,7 +92,7 @@ Module Initial_Value
     ''' </summary>
     Public Sub Fun_Name_init()
         Dim ICount As Integer = 0
-        ReDim GetName(17)
+        ReDim GetName(HPD300_PY_Max - 1)
         GetName(ICount + 0) = "交流供电模式"
         GetName(ICount + 1) = "发电额定电压"
         GetName(ICount + 2) = "发电额定频率"
@@ -117,7 +117,7 @@ Module Initial_Value
 
     Public Sub IndataConfig_Init()
         ' ReDim creates a zeroed array. Index 13 is not assigned, so it stays 0.
-        ReDim InitConfig(17)
+        ReDim InitConfig(HPD300_PY_Max - 1)
         Dim ICount As Integer = 0
         InitConfig(ICount + 0) = 0
         InitConfig(ICount + 1) = 380
