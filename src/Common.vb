@@ -408,7 +408,7 @@ RET_FALSE:
     ''' <remarks></remarks>
     Public Function Info(ByVal inftxt As info_Text) As String
         ' Language 0 selects the Chinese table; any other value selects English.
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
             Info = info_Text_C(inftxt)
         Else
             Info = info_Text_E(inftxt)
@@ -566,139 +566,139 @@ RET_FALSE:
             ' These overrides read InitValue(1), not languageName, so InitValue(1) must already
             ' match the requested language. They run after SetLanguage, so their texts win.
             With FrmMain
-                .TabPage配置选项.Text = IIf(InitValue(1) = 0, "配置选项", "Edit Config")
-                .GroupBox1.Text = IIf(InitValue(1) = 0, "通讯设置", "Communicationgs Settings")
-                .Label2.Text = IIf(InitValue(1) = 0, "模块地址", "Slave ID")
-                .Label11.Text = IIf(InitValue(1) = 0, "波特率: ", "Baud Rate: ")
-                .Label12.Text = IIf(InitValue(1) = 0, "数据位: ", "Data Bit: ")
-                .Label13.Text = IIf(InitValue(1) = 0, "奇偶校验位: ", "Parity Bit: ")
-                .Label18.Text = IIf(InitValue(1) = 0, "无", "None")
-                .Label14.Text = IIf(InitValue(1) = 0, "停止位: ", "Stop Bit: ")
+                .TabPage配置选项.Text = IIf(InitValue(1) = Language.简体中文, "配置选项", "Edit Config")
+                .GroupBox1.Text = IIf(InitValue(1) = Language.简体中文, "通讯设置", "Communicationgs Settings")
+                .Label2.Text = IIf(InitValue(1) = Language.简体中文, "模块地址", "Slave ID")
+                .Label11.Text = IIf(InitValue(1) = Language.简体中文, "波特率: ", "Baud Rate: ")
+                .Label12.Text = IIf(InitValue(1) = Language.简体中文, "数据位: ", "Data Bit: ")
+                .Label13.Text = IIf(InitValue(1) = Language.简体中文, "奇偶校验位: ", "Parity Bit: ")
+                .Label18.Text = IIf(InitValue(1) = Language.简体中文, "无", "None")
+                .Label14.Text = IIf(InitValue(1) = Language.简体中文, "停止位: ", "Stop Bit: ")
                 '-----------负载选项---------------------------------------------------------------------
-                .GroupBox3.Text = IIf(InitValue(1) = 0, "负载选项", "Load Options")
-                .Label5.Text = IIf(InitValue(1) = 0, "电流互感器变比", "Current Transform")
-                .Label3.Text = IIf(InitValue(1) = 0, "额定满载电流", "Rated Current")
-                .Label6.Text = IIf(InitValue(1) = 0, "额定功率", "Rated Power")
+                .GroupBox3.Text = IIf(InitValue(1) = Language.简体中文, "负载选项", "Load Options")
+                .Label5.Text = IIf(InitValue(1) = Language.简体中文, "电流互感器变比", "Current Transform")
+                .Label3.Text = IIf(InitValue(1) = Language.简体中文, "额定满载电流", "Rated Current")
+                .Label6.Text = IIf(InitValue(1) = Language.简体中文, "额定功率", "Rated Power")
                 '-----------发电机选项---------------------------------------------------------------------
-                .GroupBox6.Text = IIf(InitValue(1) = 0, "发电机选项", "Generator Options")
-                .Label24.Text = IIf(InitValue(1) = 0, "交流供电模式", "AC System")
-                .Label22.Text = IIf(InitValue(1) = 0, "发电额定电压", "Rated Voltage")
-                .Label20.Text = IIf(InitValue(1) = 0, "发电额定频率", "Rated Frequency")
+                .GroupBox6.Text = IIf(InitValue(1) = Language.简体中文, "发电机选项", "Generator Options")
+                .Label24.Text = IIf(InitValue(1) = Language.简体中文, "交流供电模式", "AC System")
+                .Label22.Text = IIf(InitValue(1) = Language.简体中文, "发电额定电压", "Rated Voltage")
+                .Label20.Text = IIf(InitValue(1) = Language.简体中文, "发电额定频率", "Rated Frequency")
 
-                .Label37.Text = IIf(InitValue(1) = 0, "欠压保护阈值", "Under Voltage SetVal")
-                .Label44.Text = IIf(InitValue(1) = 0, "欠压继电器断开延时", "Under Volt Trip Delay")
-                .CheckBox2.Text = IIf(InitValue(1) = 0, "缺相检测", "Loss Of Phase")
-                .CheckBox5.Text = IIf(InitValue(1) = 0, "逆相序检测", "Reverse Phase")
+                .Label37.Text = IIf(InitValue(1) = Language.简体中文, "欠压保护阈值", "Under Voltage SetVal")
+                .Label44.Text = IIf(InitValue(1) = Language.简体中文, "欠压继电器断开延时", "Under Volt Trip Delay")
+                .CheckBox2.Text = IIf(InitValue(1) = Language.简体中文, "缺相检测", "Loss Of Phase")
+                .CheckBox5.Text = IIf(InitValue(1) = Language.简体中文, "逆相序检测", "Reverse Phase")
                 '------电压互感器--------------------------------------------------------------------
-                .GroupBox4.Text = IIf(InitValue(1) = 0, "     电压互感器", "     Voltage Transform(PT)")
-                .Label35.Text = IIf(InitValue(1) = 0, "初级电压", "PT Primary")
-                .Label34.Text = IIf(InitValue(1) = 0, "次级电压", "PT Secondary")
+                .GroupBox4.Text = IIf(InitValue(1) = Language.简体中文, "     电压互感器", "     Voltage Transform(PT)")
+                .Label35.Text = IIf(InitValue(1) = Language.简体中文, "初级电压", "PT Primary")
+                .Label34.Text = IIf(InitValue(1) = Language.简体中文, "次级电压", "PT Secondary")
                 '--------------------模块信息-------------------------------------------------------
-                .TabPageModuleInf.Text = IIf(InitValue(1) = 0, "模块信息", "Module Inf")
-                .GroupBox15.Text = IIf(InitValue(1) = 0, "模块信息", "Module Inf")
+                .TabPageModuleInf.Text = IIf(InitValue(1) = Language.简体中文, "模块信息", "Module Inf")
+                .GroupBox15.Text = IIf(InitValue(1) = Language.简体中文, "模块信息", "Module Inf")
                 '-----------产品型号-------------------------------------------------
-                .Label116.Text = IIf(InitValue(1) = 0, "模块型号", "Module Type")
-                .Label89.Text = IIf(InitValue(1) = 0, "软件发布日期", "Module Issue Date")
-                .Label82.Text = IIf(InitValue(1) = 0, "模块硬件版本", "Module HardWare Version")
-                .Label83.Text = IIf(InitValue(1) = 0, "模块软件版本", "Module SoftWare Version")
+                .Label116.Text = IIf(InitValue(1) = Language.简体中文, "模块型号", "Module Type")
+                .Label89.Text = IIf(InitValue(1) = Language.简体中文, "软件发布日期", "Module Issue Date")
+                .Label82.Text = IIf(InitValue(1) = Language.简体中文, "模块硬件版本", "Module HardWare Version")
+                .Label83.Text = IIf(InitValue(1) = Language.简体中文, "模块软件版本", "Module SoftWare Version")
                 '--------------发电机数据-------------------------------------------------------
-                .TabPage校准数据.Text = IIf(InitValue(1) = 0, "校准数据", "Data Adjust")
-                .GroupBox16.Text = IIf(InitValue(1) = 0, "发电电压", "Generator")
-                .Button46.Text = IIf(InitValue(1) = 0, "设置", "SET")
-                .Button47.Text = IIf(InitValue(1) = 0, "设置", "SET")
-                .Button48.Text = IIf(InitValue(1) = 0, "设置", "SET")
-                .Button29.Text = IIf(InitValue(1) = 0, "默认值", "Default")
+                .TabPage校准数据.Text = IIf(InitValue(1) = Language.简体中文, "校准数据", "Data Adjust")
+                .GroupBox16.Text = IIf(InitValue(1) = Language.简体中文, "发电电压", "Generator")
+                .Button46.Text = IIf(InitValue(1) = Language.简体中文, "设置", "SET")
+                .Button47.Text = IIf(InitValue(1) = Language.简体中文, "设置", "SET")
+                .Button48.Text = IIf(InitValue(1) = Language.简体中文, "设置", "SET")
+                .Button29.Text = IIf(InitValue(1) = Language.简体中文, "默认值", "Default")
                 '-------------负载--------------------------------------------------------------------------------------------
-                .GroupBox17.Text = IIf(InitValue(1) = 0, "负载", "Load")
-                .Button9.Text = IIf(InitValue(1) = 0, "设置", "SET")
-                .Button8.Text = IIf(InitValue(1) = 0, "设置", "SET")
-                .Button7.Text = IIf(InitValue(1) = 0, "设置", "SET")
-                .Button43.Text = IIf(InitValue(1) = 0, "设置", "SET")
-                .Button30.Text = IIf(InitValue(1) = 0, "默认值", "Default")
+                .GroupBox17.Text = IIf(InitValue(1) = Language.简体中文, "负载", "Load")
+                .Button9.Text = IIf(InitValue(1) = Language.简体中文, "设置", "SET")
+                .Button8.Text = IIf(InitValue(1) = Language.简体中文, "设置", "SET")
+                .Button7.Text = IIf(InitValue(1) = Language.简体中文, "设置", "SET")
+                .Button43.Text = IIf(InitValue(1) = Language.简体中文, "设置", "SET")
+                .Button30.Text = IIf(InitValue(1) = Language.简体中文, "默认值", "Default")
                 '_______________发电功率因数______________________________________________________________
-                .GroupBox19.Text = IIf(InitValue(1) = 0, "发电功率因数", "Power Factor")
-                .Button42.Text = IIf(InitValue(1) = 0, "默认值", "Default")
+                .GroupBox19.Text = IIf(InitValue(1) = Language.简体中文, "发电功率因数", "Power Factor")
+                .Button42.Text = IIf(InitValue(1) = Language.简体中文, "默认值", "Default")
                 '_______________型号设置______________________________________________________________
-                .GroupBox5.Text = IIf(InitValue(1) = 0, "型号设置", "Moudle Type")
-                .Button2.Text = IIf(InitValue(1) = 0, "设置", "SET")
-                .Label36.Text = IIf(InitValue(1) = 0, "模块型号设置", "Module Type Set")
+                .GroupBox5.Text = IIf(InitValue(1) = Language.简体中文, "型号设置", "Moudle Type")
+                .Button2.Text = IIf(InitValue(1) = Language.简体中文, "设置", "SET")
+                .Label36.Text = IIf(InitValue(1) = Language.简体中文, "模块型号设置", "Module Type Set")
                 ' Only the current model's tab is relabelled, so this must run again after a model
                 ' change.
                 Select Case InitValue(0)
                     Case "HPD300"
                         '-----------------ans Display----------
-                        .GroupBox20.Text = IIf(InitValue(1) = 0, "电参量显示", "Generator Status")
+                        .GroupBox20.Text = IIf(InitValue(1) = Language.简体中文, "电参量显示", "Generator Status")
                         '-------------------power------------------------------------------------------------------------
-                        .GroupBox22.Text = IIf(InitValue(1) = 0, "电压 频率", "Voltage and Frequency")
-                        .Label197.Text = IIf(InitValue(1) = 0, "频率", "Frequency")
-                        .GroupBox32.Text = IIf(InitValue(1) = 0, "相序", "Phase")
-                        .GroupBox26.Text = IIf(InitValue(1) = 0, "电流", "Current")
+                        .GroupBox22.Text = IIf(InitValue(1) = Language.简体中文, "电压 频率", "Voltage and Frequency")
+                        .Label197.Text = IIf(InitValue(1) = Language.简体中文, "频率", "Frequency")
+                        .GroupBox32.Text = IIf(InitValue(1) = Language.简体中文, "相序", "Phase")
+                        .GroupBox26.Text = IIf(InitValue(1) = Language.简体中文, "电流", "Current")
                         '--------------------------------------------------------------------------------------------
-                        .GroupBox31.Text = IIf(InitValue(1) = 0, "电位器", "Potentiometer")
-                        .Label_HPD_PT1.Text = IIf(InitValue(1) = 0, "逆功率值(%)", "LEVEL(%)")
-                        .Label_HPD_PT2.Text = IIf(InitValue(1) = 0, "延时值(s)", "DELAY(s)")
-                        .Label_HPD_PT3.Text = IIf(InitValue(1) = 0, "过载值(%)", "OVER(%)")
-                        .Label_HPD_PT4.Text = IIf(InitValue(1) = 0, "延时值(s)", "DELAY(s)")
+                        .GroupBox31.Text = IIf(InitValue(1) = Language.简体中文, "电位器", "Potentiometer")
+                        .Label_HPD_PT1.Text = IIf(InitValue(1) = Language.简体中文, "逆功率值(%)", "LEVEL(%)")
+                        .Label_HPD_PT2.Text = IIf(InitValue(1) = Language.简体中文, "延时值(s)", "DELAY(s)")
+                        .Label_HPD_PT3.Text = IIf(InitValue(1) = Language.简体中文, "过载值(%)", "OVER(%)")
+                        .Label_HPD_PT4.Text = IIf(InitValue(1) = Language.简体中文, "延时值(s)", "DELAY(s)")
                         '--------------------------------------------------------------------------------------------
-                        .GroupBox25.Text = IIf(InitValue(1) = 0, "无功功率(kVar)", "Reactive Power(kVar)")
-                        .Label236.Text = IIf(InitValue(1) = 0, "总无功功率", "Total")
-                        .GroupBox27.Text = IIf(InitValue(1) = 0, "有功功率(kW)", "Active Power(kW)")
-                        .Label244.Text = IIf(InitValue(1) = 0, "总有功功率", "Total")
-                        .GroupBox23.Text = IIf(InitValue(1) = 0, "视在功率(kVA)", "Apparent Power(kVA)")
-                        .Label204.Text = IIf(InitValue(1) = 0, "总视在功率", "Total")
-                        .GroupBox21.Text = IIf(InitValue(1) = 0, "功率因数", "Power Factor")
-                        .Label142.Text = IIf(InitValue(1) = 0, "平均功率因数", "AVG")
-                        .GroupBox30.Text = IIf(InitValue(1) = 0, "I/O状态", "I/O Status")
-                        .Label186.Text = IIf(InitValue(1) = 0, "逆功率跳闸输出口状态", "RP TRIP RELAY")
-                        .Label252.Text = IIf(InitValue(1) = 0, "过载跳闸输出口状态", "OC TRIP RELAY")
+                        .GroupBox25.Text = IIf(InitValue(1) = Language.简体中文, "无功功率(kVar)", "Reactive Power(kVar)")
+                        .Label236.Text = IIf(InitValue(1) = Language.简体中文, "总无功功率", "Total")
+                        .GroupBox27.Text = IIf(InitValue(1) = Language.简体中文, "有功功率(kW)", "Active Power(kW)")
+                        .Label244.Text = IIf(InitValue(1) = Language.简体中文, "总有功功率", "Total")
+                        .GroupBox23.Text = IIf(InitValue(1) = Language.简体中文, "视在功率(kVA)", "Apparent Power(kVA)")
+                        .Label204.Text = IIf(InitValue(1) = Language.简体中文, "总视在功率", "Total")
+                        .GroupBox21.Text = IIf(InitValue(1) = Language.简体中文, "功率因数", "Power Factor")
+                        .Label142.Text = IIf(InitValue(1) = Language.简体中文, "平均功率因数", "AVG")
+                        .GroupBox30.Text = IIf(InitValue(1) = Language.简体中文, "I/O状态", "I/O Status")
+                        .Label186.Text = IIf(InitValue(1) = Language.简体中文, "逆功率跳闸输出口状态", "RP TRIP RELAY")
+                        .Label252.Text = IIf(InitValue(1) = Language.简体中文, "过载跳闸输出口状态", "OC TRIP RELAY")
                     Case "HVD300"
                         '------------------Ans Display----------
-                        .GroupBox33.Text = IIf(InitValue(1) = 0, "电参量显示", "Generator Status")
+                        .GroupBox33.Text = IIf(InitValue(1) = Language.简体中文, "电参量显示", "Generator Status")
                         '-------------Power----------------------------------------------------------------
-                        .GroupBox41.Text = IIf(InitValue(1) = 0, "电压 频率", "Voltage and Frequency")
-                        .Label308.Text = IIf(InitValue(1) = 0, "频率", "Frequency")
-                        .GroupBox36.Text = IIf(InitValue(1) = 0, "相序", "Phase")
+                        .GroupBox41.Text = IIf(InitValue(1) = Language.简体中文, "电压 频率", "Voltage and Frequency")
+                        .Label308.Text = IIf(InitValue(1) = Language.简体中文, "频率", "Frequency")
+                        .GroupBox36.Text = IIf(InitValue(1) = Language.简体中文, "相序", "Phase")
                         '--------------------------------------------------------------------------------------------
-                        .GroupBox37.Text = IIf(InitValue(1) = 0, "电位器", "Potentiometer")
-                        .Label_HVD_PT1.Text = IIf(InitValue(1) = 0, "过压值(%)", "OVER(%)")
-                        .Label_HVD_PT2.Text = IIf(InitValue(1) = 0, "延时值(s)", "DELAY(s)")
-                        .Label_HVD_PT3.Text = IIf(InitValue(1) = 0, "欠压值(%)", "UNDER(%)")
-                        .Label_HVD_PT4.Text = IIf(InitValue(1) = 0, "延时值(s)", "DELAY(s)")
+                        .GroupBox37.Text = IIf(InitValue(1) = Language.简体中文, "电位器", "Potentiometer")
+                        .Label_HVD_PT1.Text = IIf(InitValue(1) = Language.简体中文, "过压值(%)", "OVER(%)")
+                        .Label_HVD_PT2.Text = IIf(InitValue(1) = Language.简体中文, "延时值(s)", "DELAY(s)")
+                        .Label_HVD_PT3.Text = IIf(InitValue(1) = Language.简体中文, "欠压值(%)", "UNDER(%)")
+                        .Label_HVD_PT4.Text = IIf(InitValue(1) = Language.简体中文, "延时值(s)", "DELAY(s)")
                         '-----------------I/O the state---------------------------------------------------
-                        .GroupBox42.Text = IIf(InitValue(1) = 0, "I/O状态", "I/O Status")
-                        .Label291.Text = IIf(InitValue(1) = 0, "过压输出口状态", "OVER VOLT RELAY")
-                        .Label292.Text = IIf(InitValue(1) = 0, "欠压输出口状态", "UNDER VOLT RELAY")
+                        .GroupBox42.Text = IIf(InitValue(1) = Language.简体中文, "I/O状态", "I/O Status")
+                        .Label291.Text = IIf(InitValue(1) = Language.简体中文, "过压输出口状态", "OVER VOLT RELAY")
+                        .Label292.Text = IIf(InitValue(1) = Language.简体中文, "欠压输出口状态", "UNDER VOLT RELAY")
                     Case "HFT300"
                         '----------------Ans Display-------------------------------------------------------------
-                        .GroupBox28.Text = IIf(InitValue(1) = 0, "电参量显示", "Generator Status")
+                        .GroupBox28.Text = IIf(InitValue(1) = Language.简体中文, "电参量显示", "Generator Status")
                         '-------------------POWER--------------------------------------------------------------
-                        .GroupBox50.Text = IIf(InitValue(1) = 0, "频率", "Frequency")
-                        .Label409.Text = IIf(InitValue(1) = 0, "频率", "Frequency")
+                        .GroupBox50.Text = IIf(InitValue(1) = Language.简体中文, "频率", "Frequency")
+                        .Label409.Text = IIf(InitValue(1) = Language.简体中文, "频率", "Frequency")
                         '--------------------------------------------------------------------------------------------
-                        .GroupBox_HFT_PT.Text = IIf(InitValue(1) = 0, "电位器", "Potentiometer")
-                        .Label_HFT_PT1.Text = IIf(InitValue(1) = 0, "过频值(%)", "OVER(%)")
-                        .Label_HFT_PT2.Text = IIf(InitValue(1) = 0, "延时值(s)", "DELAY(s)")
-                        .Label_HFT_PT3.Text = IIf(InitValue(1) = 0, "欠频值(%)", "UNDER(%)")
-                        .Label_HFT_PT4.Text = IIf(InitValue(1) = 0, "延时值(s)", "DELAY(s)")
+                        .GroupBox_HFT_PT.Text = IIf(InitValue(1) = Language.简体中文, "电位器", "Potentiometer")
+                        .Label_HFT_PT1.Text = IIf(InitValue(1) = Language.简体中文, "过频值(%)", "OVER(%)")
+                        .Label_HFT_PT2.Text = IIf(InitValue(1) = Language.简体中文, "延时值(s)", "DELAY(s)")
+                        .Label_HFT_PT3.Text = IIf(InitValue(1) = Language.简体中文, "欠频值(%)", "UNDER(%)")
+                        .Label_HFT_PT4.Text = IIf(InitValue(1) = Language.简体中文, "延时值(s)", "DELAY(s)")
                         '-----------------I/0---------------------------------------------------------------
-                        .GroupBox49.Text = IIf(InitValue(1) = 0, "I/O状态", "I/O Status")
-                        .Label253.Text = IIf(InitValue(1) = 0, "过频输出口状态", "OVER FREQ RELAY")
-                        .Label254.Text = IIf(InitValue(1) = 0, "欠频输出口状态", "UNDER FREQ RELAY")
+                        .GroupBox49.Text = IIf(InitValue(1) = Language.简体中文, "I/O状态", "I/O Status")
+                        .Label253.Text = IIf(InitValue(1) = Language.简体中文, "过频输出口状态", "OVER FREQ RELAY")
+                        .Label254.Text = IIf(InitValue(1) = Language.简体中文, "欠频输出口状态", "UNDER FREQ RELAY")
                     Case "HOC300"
                         '----------------Ans Display-------------------------------------------------------------
-                        .GroupBox29.Text = IIf(InitValue(1) = 0, "电参量显示", "Generator Status")
+                        .GroupBox29.Text = IIf(InitValue(1) = Language.简体中文, "电参量显示", "Generator Status")
                         '-----------ampere--------------------------------------------------------------------
-                        .GroupBox40.Text = IIf(InitValue(1) = 0, "电流(A)", "Current(A)")
+                        .GroupBox40.Text = IIf(InitValue(1) = Language.简体中文, "电流(A)", "Current(A)")
                         '--------------------------------------------------------------------------------------------
-                        .GroupBox_HOC_PT.Text = IIf(InitValue(1) = 0, "电位器", "Potentiometer")
-                        .Label_HOC_PT1.Text = IIf(InitValue(1) = 0, "过流值(%)", "TRIP(%)")
-                        .Label_HOC_PT2.Text = IIf(InitValue(1) = 0, "延时值(s)", "DELAY(s)")
-                        .Label_HOC_PT3.Text = IIf(InitValue(1) = 0, "预跳闸值(%)", "Pre-TRIP(%)")
-                        .Label_HOC_PT4.Text = IIf(InitValue(1) = 0, "延时值(s)", "DELAY(s)")
+                        .GroupBox_HOC_PT.Text = IIf(InitValue(1) = Language.简体中文, "电位器", "Potentiometer")
+                        .Label_HOC_PT1.Text = IIf(InitValue(1) = Language.简体中文, "过流值(%)", "TRIP(%)")
+                        .Label_HOC_PT2.Text = IIf(InitValue(1) = Language.简体中文, "延时值(s)", "DELAY(s)")
+                        .Label_HOC_PT3.Text = IIf(InitValue(1) = Language.简体中文, "预跳闸值(%)", "Pre-TRIP(%)")
+                        .Label_HOC_PT4.Text = IIf(InitValue(1) = Language.简体中文, "延时值(s)", "DELAY(s)")
                         '----------------I/O-------------------------------------------------------------------
-                        .GroupBox35.Text = IIf(InitValue(1) = 0, "I/O状态", "I/O Status")
-                        .Label181.Text = IIf(InitValue(1) = 0, "过流跳闸输出口状态", "TRIP RELAY")
-                        .Label182.Text = IIf(InitValue(1) = 0, "预跳闸输出口状态", "Pre-TRIP RELAY")
+                        .GroupBox35.Text = IIf(InitValue(1) = Language.简体中文, "I/O状态", "I/O Status")
+                        .Label181.Text = IIf(InitValue(1) = Language.简体中文, "过流跳闸输出口状态", "TRIP RELAY")
+                        .Label182.Text = IIf(InitValue(1) = Language.简体中文, "预跳闸输出口状态", "Pre-TRIP RELAY")
 
                 End Select
             End With
@@ -720,9 +720,9 @@ RET_FALSE:
             InitValue(0) = "HPD300"
             ' A UI culture starting with zh selects Chinese (0); any other selects English (1).
             If Mid(System.Threading.Thread.CurrentThread.CurrentUICulture.CompareInfo.Name, 1, 2) = "zh" Then
-                InitValue(1) = 0
+                InitValue(1) = Language.简体中文
             Else
-                InitValue(1) = 1
+                InitValue(1) = Language.英文
             End If
             ' With no serial port present, the port setting is left unchanged.
             If AllCOM.Count <> 0 Then InitValue(2) = AllCOM(0)
@@ -754,9 +754,9 @@ RET_FALSE:
                 InitValue(0) = "HPD300"
                 If AllCOM.Count <> 0 Then InitValue(2) = AllCOM(0)
                 If Mid(System.Threading.Thread.CurrentThread.CurrentUICulture.CompareInfo.Name, 1, 2) = "zh" Then
-                    InitValue(1) = 0
+                    InitValue(1) = Language.简体中文
                 Else
-                    InitValue(1) = 1
+                    InitValue(1) = Language.英文
                 End If
                 FrmMain.HPD300ToolStripMenuItem.Checked = True
                 FrmMain.HPD300ToolStripMenuItem1.Checked = True
@@ -815,7 +815,7 @@ RET_FALSE:
 
         ' Key names follow the current language, and ReadInitValue ignores keys. If InitValue(1)
         ' is neither 0 nor 1, the previous InitStr contents are written.
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
             InitStr(0) = "模块"
             InitStr(1) = "语言"
             InitStr(2) = "端口"
@@ -823,7 +823,7 @@ RET_FALSE:
             InitStr(4) = "技术员2"
             InitStr(5) = "工程师"
 
-        ElseIf InitValue(1) = 1 Then
+        ElseIf InitValue(1) = Language.英文 Then
             InitStr(0) = "Module"
             InitStr(1) = "Languange"
             InitStr(2) = "COM"

@@ -398,7 +398,7 @@ Partial Public Class FrmMain
             英文ToolStripMenuItem.Checked = False
             中文ToolStripMenuItem.Checked = True
             ' 0 marks Chinese. The English handler stores 1.
-            Define.InitValue(1) = 0
+            Define.InitValue(1) = Language.简体中文
             If LFlag = False Then
                 ' Both LFlag branches make the same call.
                 Common.changeLanguage("zh-CN", Me)
@@ -419,7 +419,7 @@ Partial Public Class FrmMain
             英文ToolStripMenuItem.Checked = True
             中文ToolStripMenuItem.Checked = False
             ' 1 marks English.
-            Define.InitValue(1) = 1
+            Define.InitValue(1) = Language.英文
             If LFlag = False Then
                 Common.changeLanguage("en-US", Me)
             Else

@@ -135,7 +135,7 @@ Partial Public Class FrmMain
                 TabControl1.TabPages.Add(Me.TabPageModuleInf)
                 ' The language is applied again after each rebuild. InitValue(1) = 0 selects
                 ' Chinese, and any other value selects English.
-                If InitValue(1) = 0 Then
+                If InitValue(1) = Language.简体中文 Then
                     Common.changeLanguage("zh-CN", Me)
                 Else : Common.changeLanguage("en-US", Me)
                 End If
@@ -148,7 +148,7 @@ Partial Public Class FrmMain
                 TabControl1.TabPages.Add(Me.TabPage配置选项)
                 TabControl1.TabPages.Add(Me.TabPageHVD300)
                 TabControl1.TabPages.Add(Me.TabPageModuleInf)
-                If InitValue(1) = 0 Then
+                If InitValue(1) = Language.简体中文 Then
                     Common.changeLanguage("zh-CN", Me)
                 Else : Common.changeLanguage("en-US", Me)
                 End If
@@ -162,7 +162,7 @@ Partial Public Class FrmMain
                 TabControl1.TabPages.Add(Me.TabPage配置选项)
                 TabControl1.TabPages.Add(Me.TabPageHFT300)
                 TabControl1.TabPages.Add(Me.TabPageModuleInf)
-                If InitValue(1) = 0 Then
+                If InitValue(1) = Language.简体中文 Then
                     Common.changeLanguage("zh-CN", Me)
                 Else : Common.changeLanguage("en-US", Me)
                 End If
@@ -176,7 +176,7 @@ Partial Public Class FrmMain
                 TabControl1.TabPages.Add(Me.TabPage配置选项)
                 TabControl1.TabPages.Add(Me.TabPageHOC300)
                 TabControl1.TabPages.Add(Me.TabPageModuleInf)
-                If InitValue(1) = 0 Then
+                If InitValue(1) = Language.简体中文 Then
                     Common.changeLanguage("zh-CN", Me)
                 Else : Common.changeLanguage("en-US", Me)
                 End If

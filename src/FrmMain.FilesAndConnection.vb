@@ -24,7 +24,7 @@ Partial Public Class FrmMain
 
       ToolStripTextBox4.Text = fileName
       ToolStripTextBox4.Visible = True
-      ToolStripLabel4.Text = IIf(InitValue(1) = 1, "Config File:", "配置文件：")
+      ToolStripLabel4.Text = IIf(InitValue(1) = Language.英文, "Config File:", "配置文件：")
 
       ToolStripLabel4.Visible = True
       Try
@@ -198,9 +198,9 @@ Partial Public Class FrmMain
     ComCheck()
     ' InitValue(1) is the language: 0 for Chinese and 1 for English. The menu click runs here so
     ' the language is set before the pages are built.
-    If InitValue(1) = 0 Then
+    If InitValue(1) = Language.简体中文 Then
       中文ToolStripMenuItem.PerformClick()
-    ElseIf InitValue(1) = 1 Then
+    ElseIf InitValue(1) = Language.英文 Then
       英文ToolStripMenuItem.PerformClick()
     End If
     LFlag = True
@@ -209,7 +209,7 @@ Partial Public Class FrmMain
     TabControl1.SelectTab(TabPage配置选项)
     TabPage配置选项_Enter(TabPage配置选项, e)
     WindowState = FormWindowState.Normal
-    If InitValue(1) = 0 Then
+    If InitValue(1) = Language.简体中文 Then
       changeLanguage("zh-CN", Me)
     Else
       changeLanguage("en-US", Me)
@@ -470,7 +470,7 @@ Partial Public Class FrmMain
         ' The version line must come first and the model line second, because OpenFile skips
         ' exactly those two fields in files from 1003 on.
         Print(SaveFileNum, "File version=Ver" & Application.ProductVersion & Chr(13) + Chr(10))
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
           Print(SaveFileNum, "控制器型号=" & InitValue(0) & Chr(13) & Chr(10)) '控制器型号保存
         Else
 
@@ -512,7 +512,7 @@ Partial Public Class FrmMain
       .InitialDirectory = System.IO.Directory.GetCurrentDirectory
       If .ShowDialog = DialogResult.OK Then
 
-        ToolStripLabel4.Text = IIf(InitValue(1) = 1, "Config File:", "配置文件：")
+        ToolStripLabel4.Text = IIf(InitValue(1) = Language.英文, "Config File:", "配置文件：")
 
         ToolStripLabel4.Visible = True
         ToolStripTextBox4.Text = .FileName
@@ -580,9 +580,9 @@ Partial Public Class FrmMain
     ' An empty page means there is no version to compare against.
     If Len(Webstrings) = 0 Then
 
-      If InitValue(1) = 0 Then
+      If InitValue(1) = Language.简体中文 Then
         MsgBox("该型号控制器的测试软件尚未上传," & Chr(13) & Chr(10) & "请通知厂商添加!")
-      ElseIf InitValue(1) = 1 Then
+      ElseIf InitValue(1) = Language.英文 Then
 
         MsgBox("Doesn't upload this type of module's test soft," & Chr(13) & Chr(10) & "and please inform manufacturer to add!")
       End If
@@ -595,9 +595,9 @@ Partial Public Class FrmMain
     Select Case ChkVersionType(SoftVer, Webstrings)
       Case 0
         '提示
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
           SoftMsg = MsgBox("当前版本:V" + SoftVer + Chr(13) & Chr(10) & "最新版本:" + Webstrings + Chr(13) & Chr(10) + "您确定要更新吗?", MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation, "提示")
-        ElseIf InitValue(1) = 1 Then
+        ElseIf InitValue(1) = Language.英文 Then
 
           SoftMsg = MsgBox("Current Version:V" + SoftVer + Chr(13) & Chr(10) & "Latest Version:" + Webstrings + Chr(13) & Chr(10) + "Are you sure you want to update it?", MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation, "Prompt")
         End If
@@ -610,16 +610,16 @@ Partial Public Class FrmMain
         End If
         Exit Sub
       Case 1
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
           MsgBox("当前版本:" & SoftVer & Chr(13) & Chr(10) & "您的测试软件已经是最新版本!")
-        ElseIf InitValue(1) = 1 Then
+        ElseIf InitValue(1) = Language.英文 Then
           MsgBox("Current Version:" & Webstrings & Chr(13) & Chr(10) & "Your test software is the latest version!")
         End If
         Exit Sub
       Case 2
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
           MsgBox("您的版本号有误，请通知厂商！")
-        ElseIf InitValue(1) = 1 Then
+        ElseIf InitValue(1) = Language.英文 Then
 
           MsgBox("The version is wrong,inform the manufacturer " & " please!")
         End If
@@ -629,9 +629,9 @@ Partial Public Class FrmMain
       Case Else
         Exit Sub
     End Select
-    If InitValue(1) = 0 Then
+    If InitValue(1) = Language.简体中文 Then
       MsgBox("版本号有误，请通知厂商！")
-    ElseIf InitValue(1) = 1 Then
+    ElseIf InitValue(1) = Language.英文 Then
 
       MsgBox("The version is wrong,inform the manufacturer " & " please!")
     End If

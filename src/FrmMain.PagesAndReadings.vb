@@ -94,7 +94,7 @@ Partial Public Class FrmMain
             TabControl1.TabPages.Add(TabPageHPD300)
             TabControl1.TabPages.Add(TabPageModuleInf)
 
-            If InitValue(1) = 0 Then 'islanguage=0 汉语
+            If InitValue(1) = Language.简体中文 Then 'islanguage=0 汉语
                 changeLanguage("zh-CN", Me)
 
             Else
@@ -142,7 +142,7 @@ Partial Public Class FrmMain
             TabControl1.TabPages.Add(TabPageModuleInf)
             ChangeTabPages()
 
-            If InitValue(1) = 0 Then
+            If InitValue(1) = Language.简体中文 Then
                 changeLanguage("zh-CN", Me)
 
             Else
@@ -186,7 +186,7 @@ Partial Public Class FrmMain
             TabControl1.TabPages.Add(TabPageHFT300)
             TabControl1.TabPages.Add(TabPageModuleInf)
 
-            If InitValue(1) = 0 Then 'islanguage=0 汉语
+            If InitValue(1) = Language.简体中文 Then 'islanguage=0 汉语
                 changeLanguage("zh-CN", Me)
 
             Else
@@ -229,7 +229,7 @@ Partial Public Class FrmMain
             TabControl1.TabPages.Add(TabPageModuleInf)
 
 
-            If InitValue(1) = 0 Then 'islanguage=0 汉语
+            If InitValue(1) = Language.简体中文 Then 'islanguage=0 汉语
                 changeLanguage("zh-CN", Me)
             Else
                 changeLanguage("en-US", Me)
@@ -354,7 +354,7 @@ Partial Public Class FrmMain
                 RealTimeChangeTabPages()
                 Label85.Text = RealTimeControlType
             Else
-                Label85.Text = IIf(InitValue(1) = 0, "型号检测中", "Type is checking ")
+                Label85.Text = IIf(InitValue(1) = Language.简体中文, "型号检测中", "Type is checking ")
             End If
 
             ' Versions are stored in tenths. CStr drops ".0" from whole numbers, so it is added
@@ -577,7 +577,7 @@ Partial Public Class FrmMain
         ComboBox9.Items.Add(1)
 
         ComboBox1.Items.Clear()
-        If InitValue(1) = 0 Then
+        If InitValue(1) = Language.简体中文 Then
             ComboBox1.Items.AddRange(ParaSet.MainsType_C)
         Else
             ComboBox1.Items.AddRange(ParaSet.MainsType_E)

@@ -14,11 +14,11 @@ Public Class Frm_About
         MaximizeBox = False
         MinimizeBox = False
         ClientSize = New Size(300, 110)
-        Text = IIf(InitValue(1) = 0, "关于", "About")
+        Text = IIf(InitValue(1) = Language.简体中文, "关于", "About")
         Label1.SetBounds(12, 12, 276, 50)
         Label1.Text = Application.ProductName & "  V" & Application.ProductVersion & vbCrLf & "HPD300 / HVD300 / HFT300 / HOC300"
         ButtonOK.SetBounds(213, 75, 75, 25)
-        ButtonOK.Text = IIf(InitValue(1) = 0, "确定", "OK")
+        ButtonOK.Text = IIf(InitValue(1) = Language.简体中文, "确定", "OK")
         Controls.Add(Label1)
         Controls.Add(ButtonOK)
         AcceptButton = ButtonOK

@@ -31,10 +31,10 @@ Public Class InPW
 
     Private Sub InPW_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Exit Sub
-        Text = IIf(InitValue(1) = 0, "操作权限", "Permission")
-        Label1.Text = IIf(InitValue(1) = 0, "密码", "Password")
-        ButtonOK.Text = IIf(InitValue(1) = 0, "确定", "OK")
-        ButtonCancel.Text = IIf(InitValue(1) = 0, "取消", "Cancel")
+        Text = IIf(InitValue(1) = Language.简体中文, "操作权限", "Permission")
+        Label1.Text = IIf(InitValue(1) = Language.简体中文, "密码", "Password")
+        ButtonOK.Text = IIf(InitValue(1) = Language.简体中文, "确定", "OK")
+        ButtonCancel.Text = IIf(InitValue(1) = Language.简体中文, "取消", "Cancel")
         TextBox1.Text = ""
         TextBox1.Focus()
     End Sub

@@ -37,12 +37,12 @@ Public Class OperateSet
 
     Private Sub OperateSet_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Exit Sub
-        Text = IIf(InitValue(1) = 0, "密码设置", "Passwords")
-        PWLabel(0).Text = IIf(InitValue(1) = 0, "工程师", "Engineer")
-        PWLabel(1).Text = IIf(InitValue(1) = 0, "技术员1", "Technician1")
-        PWLabel(2).Text = IIf(InitValue(1) = 0, "技术员2", "Technician2")
-        ButtonOK.Text = IIf(InitValue(1) = 0, "确定", "OK")
-        ButtonCancel.Text = IIf(InitValue(1) = 0, "取消", "Cancel")
+        Text = IIf(InitValue(1) = Language.简体中文, "密码设置", "Passwords")
+        PWLabel(0).Text = IIf(InitValue(1) = Language.简体中文, "工程师", "Engineer")
+        PWLabel(1).Text = IIf(InitValue(1) = Language.简体中文, "技术员1", "Technician1")
+        PWLabel(2).Text = IIf(InitValue(1) = Language.简体中文, "技术员2", "Technician2")
+        ButtonOK.Text = IIf(InitValue(1) = Language.简体中文, "确定", "OK")
+        ButtonCancel.Text = IIf(InitValue(1) = Language.简体中文, "取消", "Cancel")
         PWBox(0).Text = OperatePW(1, 0)
         PWBox(1).Text = OperatePW(0, 0)
         PWBox(2).Text = OperatePW(0, 1)
