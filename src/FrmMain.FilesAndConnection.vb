@@ -469,19 +469,19 @@ Partial Public Class FrmMain
         RefreshForm()
         ' The version line must come first and the model line second, because OpenFile skips
         ' exactly those two fields in files from 1003 on.
-        Print(SaveFileNum, "File version=Ver" & Application.ProductVersion & Chr(13) + Chr(10))
+        Print(SaveFileNum, "File version=Ver" & Application.ProductVersion & vbCrLf)
         If InitValue(1) = Language.简体中文 Then
-          Print(SaveFileNum, "控制器型号=" & InitValue(0) & Chr(13) & Chr(10)) '控制器型号保存
+          Print(SaveFileNum, "控制器型号=" & InitValue(0) & vbCrLf) '控制器型号保存
         Else
 
-          Print(SaveFileNum, "Controller Type=" & InitValue(0) & Chr(13) & Chr(10)) '控制器型号保存
+          Print(SaveFileNum, "Controller Type=" & InitValue(0) & vbCrLf) '控制器型号保存
         End If
         ' OpenFile maps values by their position, not by key, so this order sets the index each
         ' value goes back into.
         For i = 0 To 17
           If GetName(i) = "" Then
           Else
-            Print(SaveFileNum, GetName(i) & "=" & Cint16(IndataConfig(i)) & Chr(13) & Chr(10))
+            Print(SaveFileNum, GetName(i) & "=" & Cint16(IndataConfig(i)) & vbCrLf)
             '保存配置参数
           End If
         Next
@@ -581,10 +581,10 @@ Partial Public Class FrmMain
     If Len(Webstrings) = 0 Then
 
       If InitValue(1) = Language.简体中文 Then
-        MsgBox("该型号控制器的测试软件尚未上传," & Chr(13) & Chr(10) & "请通知厂商添加!")
+        MsgBox("该型号控制器的测试软件尚未上传," & vbCrLf & "请通知厂商添加!")
       ElseIf InitValue(1) = Language.英文 Then
 
-        MsgBox("Doesn't upload this type of module's test soft," & Chr(13) & Chr(10) & "and please inform manufacturer to add!")
+        MsgBox("Doesn't upload this type of module's test soft," & vbCrLf & "and please inform manufacturer to add!")
       End If
       Exit Sub
     End If
@@ -596,10 +596,10 @@ Partial Public Class FrmMain
       Case 0
         '提示
         If InitValue(1) = Language.简体中文 Then
-          SoftMsg = MsgBox("当前版本:V" + SoftVer + Chr(13) & Chr(10) & "最新版本:" + Webstrings + Chr(13) & Chr(10) + "您确定要更新吗?", MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation, "提示")
+          SoftMsg = MsgBox("当前版本:V" + SoftVer + vbCrLf & "最新版本:" + Webstrings + vbCrLf + "您确定要更新吗?", MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation, "提示")
         ElseIf InitValue(1) = Language.英文 Then
 
-          SoftMsg = MsgBox("Current Version:V" + SoftVer + Chr(13) & Chr(10) & "Latest Version:" + Webstrings + Chr(13) & Chr(10) + "Are you sure you want to update it?", MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation, "Prompt")
+          SoftMsg = MsgBox("Current Version:V" + SoftVer + vbCrLf & "Latest Version:" + Webstrings + vbCrLf + "Are you sure you want to update it?", MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation, "Prompt")
         End If
         If SoftMsg = MsgBoxResult.Ok Then
           ' The version text is escaped before it is placed in the download URL.
@@ -611,9 +611,9 @@ Partial Public Class FrmMain
         Exit Sub
       Case 1
         If InitValue(1) = Language.简体中文 Then
-          MsgBox("当前版本:" & SoftVer & Chr(13) & Chr(10) & "您的测试软件已经是最新版本!")
+          MsgBox("当前版本:" & SoftVer & vbCrLf & "您的测试软件已经是最新版本!")
         ElseIf InitValue(1) = Language.英文 Then
-          MsgBox("Current Version:" & Webstrings & Chr(13) & Chr(10) & "Your test software is the latest version!")
+          MsgBox("Current Version:" & Webstrings & vbCrLf & "Your test software is the latest version!")
         End If
         Exit Sub
       Case 2
