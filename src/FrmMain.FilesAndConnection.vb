@@ -332,10 +332,10 @@ Partial Public Class FrmMain
       TmrMain.Interval = 500
       With ToolStripStatusLabel2
         .Text = Info(info_Text.未连接)
-        ToolStripButton9.Enabled = 0
-        ToolStripButton8.Enabled = 0
-        写入配置WToolStripMenuItem.Enabled = 0
-        读取配置RToolStripMenuItem.Enabled = 0
+        ToolStripButton9.Enabled = False
+        ToolStripButton8.Enabled = False
+        写入配置WToolStripMenuItem.Enabled = False
+        读取配置RToolStripMenuItem.Enabled = False
         ' Tag flips on each tick, so the status icon blinks between the two images.
         If .Tag = 1 Then
           .BackgroundImage = My.Resources.通讯连接
@@ -358,11 +358,11 @@ Partial Public Class FrmMain
       TmrMain.Interval = 100
       ToolStripStatusLabel2.Text = Info(info_Text.已连接) & " - " & RealTimeControlType
       ToolStripStatusLabel2.BackgroundImage = My.Resources.通讯正常
-      ToolStripButton9.Enabled = 1
-      读取配置RToolStripMenuItem.Enabled = 1
+      ToolStripButton9.Enabled = True
+      读取配置RToolStripMenuItem.Enabled = True
 
-      ToolStripButton8.Enabled = 1
-      写入配置WToolStripMenuItem.Enabled = 1
+      ToolStripButton8.Enabled = True
+      写入配置WToolStripMenuItem.Enabled = True
       With ToolStripStatusLabel6
         If BitDataN(0, 0) Then
           .Visible = True
