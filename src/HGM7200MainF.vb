@@ -68,7 +68,7 @@ Module HGM7200MainF
             If ModConfig(i) <> IndataConfig(i) And CancelFlag <> 0 Then
                 If i < HPD300_PY1 Then
                     Addr = EngineAddr + i
-                    If i >= 9 And RealTimeData(JianKongData.控制器软件版本) < EngineType.MTU Then
+                    If i >= Config_Engine.欠压继电器断开延时 And RealTimeData(JianKongData.控制器软件版本) < EngineType.MTU Then
                         SkipRegister = True
                     End If
                 End If
