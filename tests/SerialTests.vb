@@ -200,19 +200,26 @@ Public Class SerialTests
         ' The default and step buttons write their factors.
         For Each b In {"Button29", "Button30", "Button40"}
             Dim button = CType(GetType(FrmMain).GetProperty(b, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(Ui.Main), Button)
-            ' A broadcast gets no answer, so the buttons are off until the next poll succeeds.
-            Line.WaitFor(Function() ComCmd.WriteJZData = 0 AndAlso button.Enabled)
-            Ui.Run(Sub() button.PerformClick())
+            ' A broadcast gets no answer, so the buttons are off until the next poll succeeds. The
+            ' click comes in the same step as the check, before a poll can turn them off again.
+            Line.WaitFor(Function()
+                             If ComCmd.WriteJZData <> 0 OrElse Not button.Enabled Then Return False
+                             button.PerformClick()
+                             Return True
+                         End Function)
         Next
         Line.WaitFor(Function() Line.WritesSince(mark).Distinct().Count() = 3)
         Assert.Equal({"write 9000=1000 broadcast", "write 9012=1000 broadcast", "write 9016=1001 broadcast"}, Line.WritesSince(mark).Distinct())
         Line.WaitFor(Function() Ui.Main.Label98.Text = "400")
         ' 模块型号设置 changes the module's model, and the pages follow, with the focus on the page.
         FocusCalibrationBox()
-        Ui.Run(Sub()
-                   Ui.Main.ModuleNameComboBox.SelectedIndex = 3
-                   Ui.Main.Button2.PerformClick()
-               End Sub)
+        ' SET writes at once, so the polling pauses meanwhile: the two reads must not run inside
+        ' each other.
+        Alone(Function()
+                  Ui.Main.ModuleNameComboBox.SelectedIndex = 3
+                  Ui.Main.Button2.PerformClick()
+                  Return True
+              End Function)
         Line.WaitFor(Function() Ui.Main.TabControl1.TabPages.Contains(Ui.Main.TabPageHOC300))
         Line.SetInputs("r1200=301", "r9016=1000")
         Line.WaitFor(Function() Ui.Main.TabControl1.TabPages.Contains(Ui.Main.TabPageHPD300))
@@ -229,15 +236,22 @@ Public Class SerialTests
 
     ''' <summary>Runs a step with the polling stopped, so that only the step talks on the line.</summary>
     Private Shared Function Alone(Of T)(ByVal f As Func(Of T)) As T
-        Line.WaitFor(Function() Not Com_Hold)
-        Return Ui.Run(Function()
-                          Ui.Main.TmrMain.Stop()
-                          Try
-                              Return f()
-                          Finally
-                              Ui.Main.TmrMain.Start()
-                          End Try
-                      End Function)
+        Dim result As T
+        ' The check and the step come in one go: a poll started between them would have the step
+        ' run inside the poll's read. Inside a poll's message box the timer is already stopped,
+        ' and the poll starts it again.
+        Line.WaitFor(Function()
+                         If Com_Hold Then Return False
+                         Dim polling = Ui.Main.TmrMain.Enabled
+                         Ui.Main.TmrMain.Stop()
+                         Try
+                             result = f()
+                         Finally
+                             Ui.Main.TmrMain.Enabled = polling
+                         End Try
+                         Return True
+                     End Function)
+        Return result
     End Function
 
     <Fact>
