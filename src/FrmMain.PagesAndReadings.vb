@@ -426,9 +426,9 @@ Partial Public Class FrmMain
 
             ' Each power value is 32 bits split over two words, with the high word at the odd
             ' index. High 1 and low 4464 give 65536 + 4464 = 70000, which shows as 7000.
-            Label250.Text = String.Format(CStr(((RealTimeData(JianKongData.总有功功率高位) << 16) + (RealTimeData(JianKongData.总有功功率低位))) / 10), "0.0") 'RC_KW
-            Label235.Text = String.Format(CStr(((RealTimeData(JianKongData.总无功功率高位) << 16) + (RealTimeData(JianKongData.总无功功率低位))) / 10), "0.0") 'RC_KVAR
-            Label203.Text = String.Format(CStr(((RealTimeData(JianKongData.总视在功率高位) << 16) + (RealTimeData(JianKongData.总视在功率低位))) / 10), "0.0") 'RC_KVA
+            Label250.Text = String.Format(CStr(((CUInt(RealTimeData(JianKongData.总有功功率高位)) << 16) + (RealTimeData(JianKongData.总有功功率低位))) / 10), "0.0") 'RC_KW
+            Label235.Text = String.Format(CStr(((CUInt(RealTimeData(JianKongData.总无功功率高位)) << 16) + (RealTimeData(JianKongData.总无功功率低位))) / 10), "0.0") 'RC_KVAR
+            Label203.Text = String.Format(CStr(((CUInt(RealTimeData(JianKongData.总视在功率高位)) << 16) + (RealTimeData(JianKongData.总视在功率低位))) / 10), "0.0") 'RC_KVA
 
             ' This value goes through Cint16 and is scaled by 100, unlike the tenths used above.
             Label141.Text = Format(Cint16(RealTimeData(JianKongData.平均功率因数)) / 100, "0.00") ' Fg PF

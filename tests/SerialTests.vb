@@ -98,6 +98,16 @@ Public Class SerialTests
                    Assert.Equal(Drawing.Color.FromArgb(255, 0, 0).ToArgb(), Pixel(f.PictureBox21.Image).ToArgb())
                    Assert.NotEqual(Drawing.Color.FromArgb(255, 0, 0).ToArgb(), Pixel(f.PictureBox32.Image).ToArgb())
                End Sub)
+        ' Totals past 65535 (0.1 kW, 0.1 kVA) carry a high word. The stand-in's factors are 1.000
+        ' here, so each phase is 11000 V / √3 × 500.0 A, at pf 0.80 for the active power.
+        Line.SetInputs("uab=11000", "ubc=11000", "uca=11000", "ia=5000", "ib=5000", "ic=5000")
+        Dim kva = 3 * 11000 / Math.Sqrt(3) * 5000 / 1000
+        Line.WaitFor(Function() Ui.Main.Label190.Text = "11000V" AndAlso Ui.Main.Label239.Text = "500")
+        Ui.Run(Sub()
+                   Assert.Equal(CStr(CLng(kva * 0.8) / 10), Ui.Main.Label250.Text)
+                   Assert.Equal(CStr(CLng(kva) / 10), Ui.Main.Label203.Text)
+               End Sub)
+        Line.SetInputs("uab=400", "ubc=400", "uca=400", "ia=500", "ib=500", "ic=500")
         Line.SetInputs("r1200=303")
         Line.WaitFor(Function() Ui.Main.TabControl1.TabPages.Contains(Ui.Main.TabPageHVD300))
         Line.WaitFor(Function() Ui.Main.Label301.Text = "400V")
